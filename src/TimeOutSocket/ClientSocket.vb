@@ -1,0 +1,59 @@
+Imports System.Threading
+
+Namespace TimeOutSocket
+Class ClientSocket
+
+    Private IsConnectionSuccessful As Boolean = False
+    Private socketexception As Exception
+    Private TimeoutObject As New ManualResetEvent(False)
+    Private m_objTCPClient As New System.Net.Sockets.TcpClient
+
+    Public Function Connect(ByVal sIP As String, ByVal iPort As UInt16, ByVal timeoutMSec As Integer) As System.Net.Sockets.Socket
+        TimeoutObject.Reset()
+        socketexception = Nothing
+
+        m_objTCPClient = New System.Net.Sockets.TcpClient()
+        m_objTCPClient.BeginConnect(sIP, iPort, New AsyncCallback(AddressOf CallBackMethod), m_objTCPClient)
+        ' WaitOne returns False only if the callback has not signalled within timeoutMSec. The
+        ' callback signals on failure as well as success, so True does not mean connected.
+        If TimeoutObject.WaitOne(timeoutMSec, True) Then
+            If IsConnectionSuccessful Then
+                Return m_objTCPClient.Client
+            Else
+                ' A refused or failed connect returns Nothing instead of throwing. The cause is
+                ' kept in socketexception.
+                Return Nothing
+            End If
+        Else
+            ' Closing ends the pending attempt. Its callback can still run later and will land in
+            ' the Catch.
+            m_objTCPClient.Close()
+            Throw New TimeoutException("TimeOut Exception")
+        End If
+    End Function
+
+    Private Sub CallBackMethod(ByVal asyncresult As IAsyncResult)
+        Try
+            IsConnectionSuccessful = False
+            Dim tcpclient As System.Net.Sockets.TcpClient = asyncresult.AsyncState
+            If tcpclient.Client IsNot Nothing Then
+                tcpclient.EndConnect(asyncresult)
+                IsConnectionSuccessful = True
+            End If
+
+        Catch ex As Exception
+            IsConnectionSuccessful = False
+            socketexception = ex
+        Finally
+            ' Signalled in Finally so Connect is released whatever EndConnect does.
+            TimeoutObject.Set()
+        End Try
+    End Sub
+
+    Public Sub Dispose()
+
+        m_objTCPClient.Close()
+    End Sub
+
+End Class
+End Namespace
