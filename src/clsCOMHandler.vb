@@ -36,8 +36,11 @@ Public Class clsCOMHandler
         m_objCOMPort = New SerialPort(Trim(sCOMName), iBaudRate, oParity, 8, StopBits.One)
         m_objCOMPort.ReadTimeout = iReadTimeout
         ' 0 disables parity replacement, so a byte with a parity error is not swapped for a
-        ' substitute character.
-        m_objCOMPort.ParityReplace = 0
+        ' substitute character. Mono does not implement the setter and never replaces bytes.
+        Try
+            m_objCOMPort.ParityReplace = 0
+        Catch ex As NotImplementedException
+        End Try
 
 
         m_bDebugLog = bDebugLog

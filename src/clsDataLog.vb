@@ -79,7 +79,7 @@ Public Class clsDataLog
     ''' <param name="sCOMPort">Porta COM, IGNORATA nel caso ethernet</param>
     ''' <param name="iBaud">Baudrate, IGNORATO nel caso ethernet</param>
     ''' <param name="oParity">Tipo di parità, IGNORATO nel caso ethernet</param>
-    Public Sub AddInstrument(ByVal oHWCode As tagHWCODE_EpikInstrument, ByVal bIsEthernetInstrument As Boolean, ByVal sIPAddress As String, ByVal iRTUAddr As Byte, ByVal sCOMPort As String, ByVal iBaud As Short, ByVal oParity As Parity)
+    Public Sub AddInstrument(ByVal oHWCode As tagHWCODE_EpikInstrument, ByVal bIsEthernetInstrument As Boolean, ByVal sIPAddress As String, ByVal iRTUAddr As Byte, ByVal sCOMPort As String, ByVal iBaud As Integer, ByVal oParity As Parity)
         ' Keys start at 1 and only grow, so a key is never reused after a removal. The increment
         ' past 65535 throws OverflowException after the element has already been added.
         m_dictDataLogELEMENTS.Add(m_iLastIndex, New clsDataLogElement(oHWCode, bIsEthernetInstrument, sIPAddress, iRTUAddr, sCOMPort, iBaud, oParity))
@@ -97,7 +97,7 @@ Public Class clsDataLog
     ''' <param name="sCOMPort">Porta COM</param>
     ''' <param name="iBaud">Baudrate</param>
     ''' <param name="oParity">Tipo di parità</param>
-    Public Sub RemoveInstrument(ByVal oHWCode As tagHWCODE_EpikInstrument, ByVal iRTUAddr As Byte, ByVal sCOMPort As String, ByVal iBaud As Short, ByVal oParity As Parity)
+    Public Sub RemoveInstrument(ByVal oHWCode As tagHWCODE_EpikInstrument, ByVal iRTUAddr As Byte, ByVal sCOMPort As String, ByVal iBaud As Integer, ByVal oParity As Parity)
         ' Stays 0 when nothing matches. No key is ever 0, so the Remove below then does nothing.
         ' Only the first match is removed.
         Dim iKey As Integer
@@ -154,6 +154,7 @@ Public Class clsDataLog
         ' Must be set before any worker starts, otherwise each polling loop would exit on its
         ' first check.
         m_bKeepRunningThreads = True
+        m_lstCOM = New List(Of clsSerialData)
 
         For Each KeyDataLogElement As KeyValuePair(Of UInt16, clsDataLogElement) In m_dictDataLogELEMENTS
 
@@ -216,7 +217,8 @@ Public Class clsDataLog
 
         Dim objDataItem As clsDataLogElement = Nothing
         Dim dValue As Double = 0
-        Do While m_bKeepRunningThreads
+        ' A restart gives the ports new objects, so a worker of an earlier start ends at its next pass.
+        Do While m_bKeepRunningThreads AndAlso m_lstCOM.Contains(objCOM)
             For Each KeyDataLogElement As UInt16 In objCOM.GetAssociatedKeysList()
                 'La associated key list ritorna il nome che è la chiave nel Dictionary (m_dictDataLogELEMENTS) delle istanze da monitorare
                 objDataItem = Me.m_dictDataLogELEMENTS.Item(KeyDataLogElement)

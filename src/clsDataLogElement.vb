@@ -9,7 +9,7 @@ Imports System.IO.Ports
     Public Property IPAddress As String
     Public Property RTUAddr As Byte
     Public Property COMPort As String
-    Public Property BaudRate As Short
+    Public Property BaudRate As Integer
     Public Property Parity As Parity
 
     ''' <summary>
@@ -50,7 +50,7 @@ Imports System.IO.Ports
     End Sub
 
 
-    Public Sub New(ByVal oHWCode As tagHWCODE_EpikInstrument, ByVal bIsEthernetInstrument As Boolean, ByVal sIPAddress As String, ByVal iRTUAddr As Byte, ByVal sCOMPort As String, ByVal iBaud As Short, ByVal oParity As Parity)
+    Public Sub New(ByVal oHWCode As tagHWCODE_EpikInstrument, ByVal bIsEthernetInstrument As Boolean, ByVal sIPAddress As String, ByVal iRTUAddr As Byte, ByVal sCOMPort As String, ByVal iBaud As Integer, ByVal oParity As Parity)
         ' Must come before CloneChannels, which reads m_objInstrument.HWCode.
         m_objInstrument = New clsModbusInstrument(oHWCode)
         CloneChannels()

@@ -3,9 +3,6 @@ Imports XDMessaging
 Partial Public Class frmConfigConvertitore
     Inherits System.Windows.Forms.Form
 
-    Public Property InstrumentNumber As Short
-    Public Property InstrumentType As tagHWCODE_EpikInstrument
-
 #Region "Operazioni al caricamento della form"
 
     ''' <summary>

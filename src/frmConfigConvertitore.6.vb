@@ -353,8 +353,7 @@ Partial Public Class frmConfigConvertitore
                     If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 3, CInt(s1), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
 
                     If res_write Then
-                        ' s3 is assigned only in the first branch, so here it still holds its
-                        ' default of 0.
+                        s3 = 15 + cmbOutputInversCurr1.SelectedIndex * 16 + cmbOutputInversTens1.SelectedIndex * 32
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 18, s3, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then

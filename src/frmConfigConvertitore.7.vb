@@ -78,12 +78,14 @@ Partial Public Class frmConfigConvertitore
         End If
 
         ' The reset comes only after every register write, and all those writes still go to the
-        ' old address. The form takes the new address, baud rate and parity only after the reset,
-        ' so later traffic uses them.
+        ' old address. Only EK_FREQ fills the address, baud rate and parity controls; the form
+        ' takes them only after the reset, so later traffic uses them.
         cmdResetStrumento_Click(Nothing, Nothing)
-        InstrumentNumber = CShort(CInt(Me.txtConfigModbusAddress.Text))
-        InstrumentBaud = CInt(Me.cmbConfigBaudRate.Text)
-        InstrumentParity = StringToIOParity(Me.cmbConfigParita.Text)
+        If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK_FREQ Then
+            InstrumentNumber = CShort(CInt(Me.txtConfigModbusAddress.Text))
+            InstrumentBaud = CInt(Me.cmbConfigBaudRate.Text)
+            InstrumentParity = StringToIOParity(Me.cmbConfigParita.Text)
+        End If
         Return True
     End Function
 

@@ -128,7 +128,7 @@ Partial Public Class frmConfigStrumento
         ' therefore still reaches the device using its old settings.
         InstrumentNumber = CInt(txtConfigModbusAddress.Text)
         InstrumentBaud = CInt(cmbConfigBaudRate.Text)
-        m_objCOMPort.SetBaudRate(InstrumentBaud)
+        If Not isEthernetInstrument Then m_objCOMPort.SetBaudRate(InstrumentBaud)
         InstrumentParity = StringToIOParity(cmbConfigParita.Text)
         MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0098"), MsgBoxStyle.Information, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
     End Sub
@@ -397,8 +397,7 @@ Partial Public Class frmConfigStrumento
     End Sub
 
     ''' <summary>
-    ''' Writes one coil or holding register. A nonzero return comes only from the serial
-    ''' holding-register write.
+    ''' Writes one coil or holding register. A nonzero return comes only from the serial write.
     ''' </summary>
     Private Function EseguiScritturaUniversale(iNumRegistro As Byte, iValue As Int32, oTipoRegistro As tagTipoRegistroModbus, Optional isReset As Boolean = False) As Int16
         Dim bValue As Boolean
@@ -431,12 +430,12 @@ Partial Public Class frmConfigStrumento
         End If
 
         Select Case oTipoRegistro
-            Case tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER
+            Case tagTipoRegistroModbus.COIL, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER
                 Return m_objCOMPort.EseguiScrittura(InstrumentNumber, iNumRegistro, iValue, oTipoRegistro, isReset)
             Case Else
                 '   SCRITTURA PER TEST & CO
                 If (Not isEthernetInstrument) Then
-                    ' Over serial, coils and other non-holding types are not sent. The port is
+                    ' Over serial, other register types are not sent. The port is
                     ' closed and 0 is returned, so the next holding-register write reopens the
                     ' port through the OpenPort above.
                     m_objCOMPort.ClosePort()

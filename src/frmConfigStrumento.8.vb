@@ -185,22 +185,22 @@ Partial Public Class frmConfigStrumento
                 If Not bErrore OrElse EseguiScritturaUniversale(24, EmaCInt(txtCounter16.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
 
                 iInputValue = iInputValue _
-                + cmbFronteInput9.SelectedIndex * 2048 _
-                    + cmbFronteInput10.SelectedIndex * 1024 _
-                    + cmbFronteInput11.SelectedIndex * 512 _
-                    + cmbFronteInput12.SelectedIndex * 256 _
-                        + cmbFronteInput13.SelectedIndex * 2048 _
-                            + cmbFronteInput14.SelectedIndex * 1024 _
-                                + cmbFronteInput15.SelectedIndex * 512 _
-                                    + cmbFronteInput16.SelectedIndex * 256
-                iTmpValue = iTmpValue + chkReadReset9.CheckState * 2048 _
-                    + chkReadReset10.CheckState * 1024 _
-                    + chkReadReset11.CheckState * 512 _
-                    + chkReadReset12.CheckState * 256 _
-                        + chkReadReset13.CheckState * 2048 _
-                            + chkReadReset14.CheckState * 1024 _
-                                + chkReadReset15.CheckState * 512 _
-                                    + chkReadReset16.CheckState * 256
+                + cmbFronteInput9.SelectedIndex * 128 _
+                    + cmbFronteInput10.SelectedIndex * 64 _
+                    + cmbFronteInput11.SelectedIndex * 32 _
+                    + cmbFronteInput12.SelectedIndex * 16 _
+                        + cmbFronteInput13.SelectedIndex * 8 _
+                            + cmbFronteInput14.SelectedIndex * 4 _
+                                + cmbFronteInput15.SelectedIndex * 2 _
+                                    + cmbFronteInput16.SelectedIndex
+                iTmpValue = iTmpValue + chkReadReset9.CheckState * 128 _
+                    + chkReadReset10.CheckState * 64 _
+                    + chkReadReset11.CheckState * 32 _
+                    + chkReadReset12.CheckState * 16 _
+                        + chkReadReset13.CheckState * 8 _
+                            + chkReadReset14.CheckState * 4 _
+                                + chkReadReset15.CheckState * 2 _
+                                    + chkReadReset16.CheckState
             End If
 
             ' stato inizale input impulsivi
@@ -220,9 +220,11 @@ Partial Public Class frmConfigStrumento
                                     OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_MIX Then
 
             ' stato inizale output digitali
+            iTmpValue = 0
             If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_SLIM _
-               OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_MIX Then
-                ' For the 4-in/4-out models only outputs 5 to 8 exist, at bits 11 down to 8.
+               OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_MIX _
+               OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O_ETH Then
+                ' Outputs 5 to 8 (the only ones on the 4-in/4-out models) are bits 11 down to 8.
                 ' Example: outputs 5 and 8 checked give 2048 + 256 = 2304.
                 iTmpValue = chkOutputStartState5.CheckState * 2048 _
                     + chkOutputStartState6.CheckState * 1024 _

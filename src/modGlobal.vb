@@ -36,6 +36,31 @@ Public Module modGlobal
     End Structure
 
 #Region "DEFINIZIONI STRUTTURE VARIABILI"
+    Public Enum tagGiuntoFreddo
+        NESSUNA_COMPENSAZIONE = 0
+        COMPENSAZIONE_GIUNTO = 1
+        RESISTENZA_2_FILI = 2
+    End Enum
+
+    ''' <summary>
+    ''' What an input type of a converter is: a reading row (RIC_AI), a selectable input type
+    ''' (RIC_LINEARIZED_VALUE), or both (None).
+    ''' </summary>
+    Public Enum tagHWCODE_IN8
+        RIC_AI = 0
+        RIC_LINEARIZED_VALUE = 1
+        None = 2
+    End Enum
+
+    ''' <summary>
+    ''' Keys of the three EK_FREQ entries in g_dictTipoIngressoConvertitore.
+    ''' </summary>
+    Public Enum tagFreqAssignOutputInput
+        DOUT_1_GATE = 0
+        DOUT_2_FREQ = 1
+        DOUT_3_PROC = 2
+    End Enum
+
     ''' <summary>
     ''' SALITA is 0 and DISCESA is 1 by declaration order.
     ''' </summary>
