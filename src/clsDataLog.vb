@@ -171,13 +171,13 @@ Public Class clsDataLog
 
                 Dim bFound As Boolean = False
 
-                ' Instruments on the same port share one clsSerialData that holds their dictionary
-                ' keys. They are polled one after another by a single worker.
+                ' Instruments on the same port share one clsSerialData that holds their elements.
+                ' They are polled one after another by a single worker.
                 For Each objCOM As clsSerialData In m_lstCOM
 
                     If objCOM.PortName = KeyDataLogElement.Value.COMPort Then
                         bFound = True
-                        objCOM.AddToMonitor(KeyDataLogElement.Key)
+                        objCOM.AddToMonitor(KeyDataLogElement.Value)
                         Exit For
                     End If
 
@@ -188,7 +188,7 @@ Public Class clsDataLog
                     Dim objCOM As clsSerialData
 
                     objCOM = New clsSerialData(KeyDataLogElement.Value.COMPort)
-                    objCOM.AddToMonitor(KeyDataLogElement.Key)
+                    objCOM.AddToMonitor(KeyDataLogElement.Value)
                     m_lstCOM.Add(objCOM)
                 End If
 
@@ -215,13 +215,11 @@ Public Class clsDataLog
 
     Private Sub DoRTUCommunication(objCOM As clsSerialData)
 
-        Dim objDataItem As clsDataLogElement = Nothing
         Dim dValue As Double = 0
         ' A restart gives the ports new objects, so a worker of an earlier start ends at its next pass.
+        ' It holds the elements themselves, so an instrument removed after a stop ends its last pass.
         Do While m_bKeepRunningThreads AndAlso m_lstCOM.Contains(objCOM)
-            For Each KeyDataLogElement As UInt16 In objCOM.GetAssociatedKeysList()
-                'La associated key list ritorna il nome che è la chiave nel Dictionary (m_dictDataLogELEMENTS) delle istanze da monitorare
-                objDataItem = Me.m_dictDataLogELEMENTS.Item(KeyDataLogElement)
+            For Each objDataItem As clsDataLogElement In objCOM.GetAssociatedElements()
                 ' Reapplied for each instrument, because instruments on one port may use different
                 ' baud rates or parity.
                 objCOM.SetSerialReady(objDataItem.BaudRate, objDataItem.Parity)
@@ -325,6 +323,8 @@ Public Class clsDataLog
                     End If
                 End If
             Next
+            ' A pause per pass, as a serial request has, so the instrument is not flooded.
+            Thread.Sleep(100)
         Loop
 
         oMasterTCP.Disconnect()

@@ -5,7 +5,7 @@ Imports System.IO.Ports
 Public Class clsSerialData
     Inherits clsCOMHandler
 
-    Private m_lstAssociatedIDs As New List(Of UInt32)
+    Private m_lstAssociatedElements As New List(Of clsDataLogElement)
 
     Public ReadOnly Property PortName As String
         Get
@@ -41,15 +41,15 @@ Public Class clsSerialData
     ''' <summary>
     ''' Returns the live list; changes made by callers alter what this port watches.
     ''' </summary>
-    Public Function GetAssociatedKeysList() As List(Of UInt32)
-        Return m_lstAssociatedIDs
+    Public Function GetAssociatedElements() As List(Of clsDataLogElement)
+        Return m_lstAssociatedElements
     End Function
 
     ''' <summary>
-    ''' Duplicates are not checked, so the same ID can be watched twice.
+    ''' Duplicates are not checked, so the same instrument can be watched twice.
     ''' </summary>
-    Public Sub AddToMonitor(ByVal uiD As UInt32)
-        m_lstAssociatedIDs.Add(uiD)
+    Public Sub AddToMonitor(ByVal objElement As clsDataLogElement)
+        m_lstAssociatedElements.Add(objElement)
     End Sub
 
 
@@ -59,16 +59,13 @@ Public Class clsSerialData
     End Sub
 
     Public Sub SetSerialReady(ByVal uiBaud As UInt32, oParity As Parity)
-        If m_objCOMPort.IsOpen = True Then
-            ' The port is closed and reopened only when baud or parity really change, so a port
-            ' already set up keeps running.
-            If m_objCOMPort.BaudRate <> uiBaud OrElse m_objCOMPort.Parity <> oParity Then
-                ClosePort()
-                ' A baud rate above Integer.MaxValue overflows here.
-                m_objCOMPort.BaudRate = CInt(uiBaud)
-                m_objCOMPort.Parity = oParity
-                OpenPort()
-            End If
+        ' The port is closed and reopened only when baud or parity really change, so a port
+        ' already set up keeps running.
+        If m_objCOMPort.BaudRate <> uiBaud OrElse m_objCOMPort.Parity <> oParity Then
+            ClosePort()
+            ' A baud rate above Integer.MaxValue overflows here.
+            m_objCOMPort.BaudRate = CInt(uiBaud)
+            m_objCOMPort.Parity = oParity
         End If
 
         If Not m_objCOMPort.IsOpen Then OpenPort()

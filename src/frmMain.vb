@@ -410,6 +410,7 @@ Public Class frmMain
         Enabler(False, cmdAvviaDL, cmdRimuoviDL, grpScansione, grpAzioni)
         cmdArrestaDL.Enabled = True
         zgcGrafico.GraphPane.CurveList.Clear()
+        m_frmRealTimeData.grdStrumData.Rows.Clear()
         m_dtInizioAcquisizione = Now
         m_objDataLog.StartSupervision()
         tmrDataLog.Enabled = True
