@@ -407,7 +407,7 @@ Public Class frmMain
 
     Private Sub cmdAvviaDL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAvviaDL.Click
         FermaRicerca()
-        Enabler(False, cmdAvviaDL, cmdRimuoviDL, grpScansione, grpAzioni)
+        Enabler(False, cmdAvviaDL, cmdRimuoviDL, chkLstCanali, grpScansione, grpAzioni)
         cmdArrestaDL.Enabled = True
         zgcGrafico.GraphPane.CurveList.Clear()
         m_frmRealTimeData.grdStrumData.Rows.Clear()
@@ -420,7 +420,7 @@ Public Class frmMain
     Private Sub cmdArrestaDL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdArrestaDL.Click
         m_objDataLog.StopSupervision()
         tmrDataLog.Enabled = False
-        Enabler(True, cmdAvviaDL, cmdRimuoviDL, grpScansione, grpAzioni)
+        Enabler(True, cmdAvviaDL, cmdRimuoviDL, chkLstCanali, grpScansione, grpAzioni)
         cmdArrestaDL.Enabled = False
     End Sub
 

@@ -25,10 +25,10 @@ start)
     [ -f "$D/ptyfix.so" ] || gcc -shared -fPIC -o "$D/ptyfix.so" "$D/ptyfix.c" -ldl || exit 1
     [ -f "$EXE" ] || { OUT=$(dotnet build "$D/InstrumentSimulator" -c Release -nologo -v q) || { echo "$OUT"; exit 1; }; }
     if [ $# -eq 0 ]; then
-        set -- --rtu "addr=1;hw=0x94;fw=120;sn=10 20 30;tag=ANALOGICO 1;irf23=31.5;irf25=1.25;irf27=2.5;irf29=5;irf31=7.5" \
-            --rtu "addr=2;hw=0x98;fw=120;sn=10 20 31;tag=DIGITALE 2;ir4=0xA000;di1=1;di3=1" \
-            --rtu "addr=3;hw=1;fw=120;sn=10 20 32" \
-            --rtu "addr=4;hw=18;fw=120;sn=10 20 33" \
+        set -- --rtu "addr=1;hw=0x94;fw=120;hr1=4;hr2=1;sn=10 20 30;tag=ANALOGICO 1;irf23=31.5;irf25=1.25;irf27=2.5;irf29=5;irf31=7.5" \
+            --rtu "addr=2;hw=0x98;fw=120;hr1=4;hr2=2;sn=10 20 31;tag=DIGITALE 2;ir4=0xA000;di1=1;di3=1" \
+            --rtu "addr=3;hw=1;fw=120;hr1=4;hr2=3;sn=10 20 32;irf3=24.5;irf5=1.5" \
+            --rtu "addr=4;hw=18;fw=120;hr1=4;hr2=4;sn=10 20 33" \
             --eth "hw=0xA0;fw=120;irf23=30;irf25=0.5;irf27=9.75"
     fi
     rm -f $TTY $SIM
