@@ -71,12 +71,15 @@ Partial Public Class frmConfigStrumento
                 (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4R_SLIM) OrElse
                 (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4T_SLIM) OrElse
                 (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4T_ISO_SLIM) OrElse
+                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_V) OrElse
+                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_I) OrElse
+                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_V_ETH) OrElse
+                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_I_ETH) OrElse
                 (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R) OrElse
                 (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R_ETH) OrElse
                 (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T) OrElse
                 (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T_ETH)) Then
-                ' The filter register is written only for the instrument types listed above; other
-                ' types skip it even when the field is enabled.
+                ' Written for the same types EseguiLetturaGenerale reads the filter from.
                 If (EseguiScritturaUniversale(m_btIIRAddress, nPasso, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0) Then
                     MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0082"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
                     Exit Sub
@@ -253,10 +256,8 @@ Partial Public Class frmConfigStrumento
         Dim iAnalogInputType As Int16
         Dim iLastIIRAddressCode As Int16
         Dim iLastAnLimitCheckedState As Int16
-        ' Receives an unsigned register through a ByRef Object parameter. A count above 32767
-        ' cannot be converted back to Int16, so it throws OverflowException, which the Catch
-        ' reports.
-        Dim iComErrorsCount As Int16
+        ' Holds the whole unsigned register: on the digital models it also carries the inputs.
+        Dim iComErrorsCount As Integer
         Dim dtemperatureread As Double
 
         iLastBaudParitaCode = 0
@@ -397,7 +398,7 @@ Partial Public Class frmConfigStrumento
     End Sub
 
     ''' <summary>
-    ''' Writes one coil or holding register. A nonzero return comes only from the serial write.
+    ''' Writes one coil or holding register. Returns 0 on success.
     ''' </summary>
     Private Function EseguiScritturaUniversale(iNumRegistro As Byte, iValue As Int32, oTipoRegistro As tagTipoRegistroModbus, Optional isReset As Boolean = False) As Int16
         Dim bValue As Boolean
@@ -413,15 +414,15 @@ Partial Public Class frmConfigStrumento
 
         If (isEthernetInstrument) Then
             'For test through COM - ModBus TCP gateway
+            ' A write that gets no reply returns -1. Writes use unit id 0, while reads use unit id 1.
+            Dim btRisultato As Byte() = Nothing
             Select Case oTipoRegistro
                 Case tagTipoRegistroModbus.COIL
-                    ' The network branch ignores the outcome and always returns 0, so the callers'
-                    ' error messages can fire only on the serial path. Writes use unit id 0, while
-                    ' reads use unit id 1.
-                    m_objModbusTCPMaster.WriteSingleCoils(0, 0, iNumRegistro, bValue, Nothing)
+                    m_objModbusTCPMaster.WriteSingleCoils(0, 0, iNumRegistro, bValue, btRisultato)
                 Case tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER
-                    m_objModbusTCPMaster.WriteSingleRegister(0, 0, iNumRegistro, bBuffer, Nothing)
+                    m_objModbusTCPMaster.WriteSingleRegister(0, 0, iNumRegistro, bBuffer, btRisultato)
             End Select
+            If btRisultato Is Nothing Then Return -1
             Return 0
         End If
 

@@ -112,7 +112,7 @@ Namespace ModbusTCPLib
                 End If
                 Return New Byte() {btBody(3), btBody(4)}
 
-            Catch ex As SocketException When ex.SocketErrorCode = SocketError.TimedOut
+            Catch ex As SocketException When ex.SocketErrorCode = SocketError.TimedOut OrElse ex.SocketErrorCode = SocketError.WouldBlock
                 RaiseEvent OnException(id, unit, btFunction, &HFF)
             Catch ex As Exception
                 RaiseEvent OnException(id, unit, btFunction, &HFE)

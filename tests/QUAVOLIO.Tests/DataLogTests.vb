@@ -85,6 +85,7 @@ Public Class DataLogTests
     <Fact>
     Public Sub Il_data_log_mostra_i_valori_e_il_grafico_e_riparte()
         Esegui(Sub()
+                   ScriviContatore(0)
                    Dim frm As frmMain = Finestra(2, 2)
                    Try
                        LeggiEthernet(frm)
