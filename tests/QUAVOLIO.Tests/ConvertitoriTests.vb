@@ -4,18 +4,6 @@ Imports System.IO
 Public Class ConvertitoriTests
 
     Private Shared m_oErrore As Exception
-    Private Shared ReadOnly m_sLog As String = "/tmp/quavolio-sim-" & Path.GetFileName(Porta) & ".log"
-
-    Private Shared Function Testo(ByVal sCodice As String) As String
-        Return Global.QUAVOLIO.My.Resources.ResourceManager.GetString("ITA" & sCodice)
-    End Function
-
-    ''' <summary>The simulator's log lines from iDa on.</summary>
-    Private Shared Function Log(Optional ByVal iDa As Integer = 0) As String()
-        Using oFile As New FileStream(m_sLog, FileMode.Open, FileAccess.Read, FileShare.ReadWrite), oLettore As New StreamReader(oFile)
-            Return oLettore.ReadToEnd().Split(New Char() {vbLf}, StringSplitOptions.RemoveEmptyEntries).Skip(iDa).ToArray()
-        End Using
-    End Function
 
     ''' <summary>When a T shows, runs oAzione on it from the UI loop (so its message boxes get closed), then closes it if bChiudi.</summary>
     Private Shared Function AllApertura(Of T As Form)(ByVal oAzione As Action(Of T), Optional ByVal bChiudi As Boolean = True) As Timer

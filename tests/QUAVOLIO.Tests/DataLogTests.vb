@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports System.Globalization
-Imports System.IO
 Imports System.IO.Ports
 Imports System.Reflection
 
@@ -71,9 +70,7 @@ Public Class DataLogTests
 
     ''' <summary>The requests that reached the simulator, from its log: sTipo is " RTU " or " TCP ".</summary>
     Private Shared Function Richieste(ByVal sTipo As String) As List(Of String)
-        Using fs As New FileStream("/tmp/quavolio-sim-" & Path.GetFileName(Porta) & ".log", FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            Return New StreamReader(fs).ReadToEnd().Split(ControlChars.Lf).Where(Function(s) s.Contains(sTipo) AndAlso s.Contains("<-")).ToList()
-        End Using
+        Return Log().Where(Function(s) s.Contains(sTipo) AndAlso s.Contains("<-")).ToList()
     End Function
 
     Private Shared Sub ScriviContatore(ByVal iValore As Integer)

@@ -64,7 +64,7 @@ Public Class EthernetTests
             ModuliIOTests.ApriDialogo(Of frmAssegnaIP)(frm.cmdEthernet, Sub(f)
                 f.txtIP1.Text = "300"
                 f.cmdAssegnaIP.PerformClick()
-                Assert.Equal({ModuliIOTests.Testo("0101")}, Messaggi)
+                Assert.Equal({Testo("0101")}, Messaggi)
                 Assert.True(f.Visible)
                 DaiIndirizzo(f)
             End Sub)
@@ -79,7 +79,7 @@ Public Class EthernetTests
                 f.txtLowLimit1.Text = "-5"
                 f.cmdDoWrite.PerformClick()
                 f.cmdResetErrorCount.PerformClick()
-                Assert.Equal({"0027", "0081", "0098", "0099", "0041"}.Select(AddressOf ModuliIOTests.Testo), Messaggi)
+                Assert.Equal({"0027", "0081", "0098", "0099", "0041"}.Select(AddressOf Testo), Messaggi)
 
                 f.txtCostTempoFiltroIIR.Text = ""
                 f.cmdConfigLeggi.PerformClick()
@@ -96,7 +96,7 @@ Public Class EthernetTests
                 ' The connection drops: the next write gets no reply.
                 GetType(frmConfigStrumento).GetField("m_objModbusTCPMaster", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f).Disconnect()
                 f.cmdResetErrorCount.PerformClick()
-                Assert.Equal({ModuliIOTests.Testo("0042")}, Messaggi)
+                Assert.Equal({Testo("0042")}, Messaggi)
             End Sub)
         End Sub)
     End Sub

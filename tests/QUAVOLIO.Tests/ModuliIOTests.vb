@@ -26,10 +26,6 @@ Public Class ModuliIOTests
         If oErrore IsNot Nothing Then Throw New Exception(oErrore.ToString(), oErrore)
     End Sub
 
-    Friend Shared Function Testo(ByVal sCodice As String) As String
-        Return QUAVOLIO.My.Resources.ResourceManager.GetString(g_sLanguage & sCodice)
-    End Function
-
     Private Shared Sub Clicca(ByVal pct As PictureBox)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pct, {EventArgs.Empty})
     End Sub

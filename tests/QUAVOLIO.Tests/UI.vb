@@ -93,6 +93,18 @@ Public Module UI
         Next
     End Sub
 
+    ''' <summary>The program's text for a resource code.</summary>
+    Public Function Testo(ByVal sCodice As String) As String
+        Return Global.QUAVOLIO.My.Resources.ResourceManager.GetString(g_sLanguage & sCodice)
+    End Function
+
+    ''' <summary>The simulator's log lines from iDa on.</summary>
+    Public Function Log(Optional ByVal iDa As Integer = 0) As String()
+        Using oFile As New IO.FileStream("/tmp/quavolio-sim-" & IO.Path.GetFileName(Porta) & ".log", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite), oLettore As New IO.StreamReader(oFile)
+            Return oLettore.ReadToEnd().Split(New Char() {vbLf}, StringSplitOptions.RemoveEmptyEntries).Skip(iDa).ToArray()
+        End Using
+    End Function
+
     ''' <summary>Opens the main window as the program does and scans the addresses iDa..iA at 9600 None.</summary>
     Public Function FinestraPrincipale(Optional ByVal iDa As Integer = 0, Optional ByVal iA As Integer = 0) As frmMain
         Dim frm As New frmMain
