@@ -288,12 +288,20 @@ Public Class frmMain
     End Sub
 
     Private Sub cmdEthernet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEthernet.Click
-        Dim frm As New frmAssegnaIP
-        If frm.ShowDialog(Me) = DialogResult.OK Then
-            LeggiStrumentoEthernet(frm.IPCifra1 & "." & frm.IPCifra2 & "." & frm.IPCifra3 & "." & frm.IPCifra4)
-        End If
-        frm.Dispose()
+        Dim sIndirizzoIP As String = ChiediIndirizzoIP()
+        If sIndirizzoIP <> "" Then LeggiStrumentoEthernet(sIndirizzoIP)
     End Sub
+
+    ''' <summary>
+    ''' The address given in frmAssegnaIP, or "" when it is cancelled.
+    ''' </summary>
+    Private Function ChiediIndirizzoIP() As String
+        Dim sIndirizzoIP As String = ""
+        Dim frm As New frmAssegnaIP
+        If frm.ShowDialog(Me) = DialogResult.OK Then sIndirizzoIP = frm.IPCifra1 & "." & frm.IPCifra2 & "." & frm.IPCifra3 & "." & frm.IPCifra4
+        frm.Dispose()
+        Return sIndirizzoIP
+    End Function
 
     ''' <summary>
     ''' Reads an Ethernet instrument's identity, status and tag as the scan does over serial.
@@ -321,12 +329,8 @@ Public Class frmMain
         Dim sIndirizzoIP As String = ""
         If oRiga IsNot Nothing Then sIndirizzoIP = oRiga.Cells(colIP.Index).Value
 
-        If sIndirizzoIP = "" Then
-            Dim frmIP As New frmAssegnaIP
-            If frmIP.ShowDialog(Me) = DialogResult.OK Then sIndirizzoIP = frmIP.IPCifra1 & "." & frmIP.IPCifra2 & "." & frmIP.IPCifra3 & "." & frmIP.IPCifra4
-            frmIP.Dispose()
-            If sIndirizzoIP = "" Then Exit Sub
-        End If
+        If sIndirizzoIP = "" Then sIndirizzoIP = ChiediIndirizzoIP()
+        If sIndirizzoIP = "" Then Exit Sub
 
         Dim frm As New frmFixModbusTCP_ID
         frm.IndirizzoTCP = sIndirizzoIP
