@@ -3,34 +3,10 @@ Imports System.IO
 ''' <summary>Issue 5: the converters' data, their configuration window and the service calibration, from the main window.</summary>
 Public Class ConvertitoriTests
 
-    Private Shared m_oErrore As Exception
-
-    ''' <summary>When a T shows, runs oAzione on it from the UI loop (so its message boxes get closed), then closes it if bChiudi.</summary>
-    Private Shared Function AllApertura(Of T As Form)(ByVal oAzione As Action(Of T), Optional ByVal bChiudi As Boolean = True) As Timer
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                 If f Is Nothing OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible) Then Exit Sub
-                                 tmr.Stop()
-                                 Try
-                                     oAzione(f)
-                                 Catch ex As Exception
-                                     If m_oErrore Is Nothing Then m_oErrore = ex
-                                 End Try
-                                 If bChiudi Then f.Close()
-                             End Sub
-        tmr.Start()
-        Return tmr
-    End Function
-
     ''' <summary>Configures the converter at iIndirizzo from the main window, running oAzione on its window.</summary>
     Private Shared Sub Configura(ByVal frm As frmMain, ByVal iIndirizzo As Integer, ByVal oAzione As Action(Of frmConfigConvertitore))
         SelezionaRiga(frm, iIndirizzo)
-        m_oErrore = Nothing
-        Using tmr As Timer = AllApertura(oAzione)
-            frm.cmdConfigura.PerformClick()
-        End Using
-        If m_oErrore IsNot Nothing Then Throw New Exception(m_oErrore.ToString(), m_oErrore)
+        ApriDialogo(frm.cmdConfigura, oAzione)
         Assert.Equal(iIndirizzo & "|9600|None", String.Join("|", frm.grdStrumenti.CurrentRow.Cells(frm.colIndirizzo.Index).Value,
                                                               frm.grdStrumenti.CurrentRow.Cells(frm.colBaud.Index).Value, frm.grdStrumenti.CurrentRow.Cells(frm.colParita.Index).Value))
     End Sub

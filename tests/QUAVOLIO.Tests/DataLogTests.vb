@@ -21,11 +21,7 @@ Public Class DataLogTests
     End Function
 
     Private Shared Sub LeggiEthernet(ByVal frm As frmMain)
-        AlDialogo(Of frmAssegnaIP)(Sub(d)
-                                       Dim sCifre() As String = IndirizzoIP.Split("."c)
-                                       d.txtIP1.Text = sCifre(0) : d.txtIP2.Text = sCifre(1) : d.txtIP3.Text = sCifre(2) : d.txtIP4.Text = sCifre(3)
-                                       d.cmdAssegnaIP.PerformClick()
-                                   End Sub)
+        AlDialogo(Of frmAssegnaIP)(AddressOf DaiIndirizzoIP)
         frm.cmdEthernet.PerformClick()
     End Sub
 

@@ -4,15 +4,6 @@ Imports System.Net.Sockets
 ''' <summary>Issue 4: Ethernet instruments: the Modbus TCP client, their configuration and the unit-ID fix.</summary>
 Public Class EthernetTests
 
-    Private Shared Sub DaiIndirizzo(ByVal f As frmAssegnaIP)
-        Dim sParti() As String = IndirizzoIP.Split("."c)
-        f.txtIP1.Text = sParti(0)
-        f.txtIP2.Text = sParti(1)
-        f.txtIP3.Text = sParti(2)
-        f.txtIP4.Text = sParti(3)
-        f.cmdAssegnaIP.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub Il_master_TCP_legge_e_scrive_lo_strumento()
         Dim objMaster As New ModbusTCPLib.Master(IndirizzoIP, 502, True)
@@ -61,17 +52,17 @@ Public Class EthernetTests
     Public Sub Lo_strumento_Ethernet_trovato_al_suo_indirizzo_viene_configurato()
         Esegui(Sub()
             Dim frm As frmMain = FinestraPrincipale()
-            ModuliIOTests.ApriDialogo(Of frmAssegnaIP)(frm.cmdEthernet, Sub(f)
+            ApriDialogo(Of frmAssegnaIP)(frm.cmdEthernet, Sub(f)
                 f.txtIP1.Text = "300"
                 f.cmdAssegnaIP.PerformClick()
                 Assert.Equal({Testo("0101")}, Messaggi)
                 Assert.True(f.Visible)
-                DaiIndirizzo(f)
+                DaiIndirizzoIP(f)
             End Sub)
             SelezionaRiga(frm, IndirizzoIP)
             Assert.Equal({"EI8A-V ETH", "1.2"}, {frm.colModello, frm.colFirmware}.Select(Function(c) frm.grdStrumenti.CurrentRow.Cells(c.Index).Value))
 
-            ModuliIOTests.ApriDialogo(Of frmConfigStrumento)(frm.cmdConfigura, Sub(f)
+            ApriDialogo(Of frmConfigStrumento)(frm.cmdConfigura, Sub(f)
                 Assert.Empty(Messaggi)
                 Assert.Equal(Format(0.5, "0.###"), f.txtAnalogFloatRead1.Text)
                 f.txtCostTempoFiltroIIR.Text = "500"
@@ -107,8 +98,8 @@ Public Class EthernetTests
             Dim objMaster As New ModbusTCPLib.Master(IndirizzoIP, 502, True)
             objMaster.WriteSingleRegister(1, 1, 2, New Byte() {0, 7}, Nothing)
             Dim frm As frmMain = FinestraPrincipale()
-            AlDialogo(Of frmAssegnaIP)(AddressOf DaiIndirizzo)
-            ModuliIOTests.ApriDialogo(Of frmFixModbusTCP_ID)(frm.cmdFixID, Sub(f)
+            AlDialogo(Of frmAssegnaIP)(AddressOf DaiIndirizzoIP)
+            ApriDialogo(Of frmFixModbusTCP_ID)(frm.cmdFixID, Sub(f)
                 f.cmdRecuperaStrumento.PerformClick()
                 Assert.Equal(256, f.barProgress.Value)
                 Assert.Equal(DialogResult.OK, f.DialogResult)
@@ -117,10 +108,10 @@ Public Class EthernetTests
             objMaster.ReadHoldingRegister(1, 1, 2, 1, btDati)
             Assert.Equal(New Byte() {0, 1}, btDati)
 
-            AlDialogo(Of frmAssegnaIP)(AddressOf DaiIndirizzo)
+            AlDialogo(Of frmAssegnaIP)(AddressOf DaiIndirizzoIP)
             frm.cmdEthernet.PerformClick()
             SelezionaRiga(frm, IndirizzoIP)
-            ModuliIOTests.ApriDialogo(Of frmFixModbusTCP_ID)(frm.cmdFixID, Sub(f)
+            ApriDialogo(Of frmFixModbusTCP_ID)(frm.cmdFixID, Sub(f)
                 Dim tmrArresta As New Timer With {.Interval = 10}
                 AddHandler tmrArresta.Tick, Sub() If f.barProgress.Value >= 3 Then f.cmdArresta.PerformClick()
                 tmrArresta.Start()

@@ -4,28 +4,6 @@ Imports System.IO.Ports
 ''' <summary>Issue 3: the I/O modules' configuration window, opened from the main window, over serial.</summary>
 Public Class ModuliIOTests
 
-    ''' <summary>Clicks cmd; once the modal T it opens has loaded, runs oAzione on it and closes it. Messaggi starts empty.</summary>
-    Friend Shared Sub ApriDialogo(Of T As Form)(ByVal cmd As Button, ByVal oAzione As Action(Of T))
-        Dim oErrore As Exception = Nothing
-        AlDialogo(Of T)(Sub(f)
-            Dim tmrAvvio As New Timer With {.Interval = 50}
-            AddHandler tmrAvvio.Tick, Sub()
-                If Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible) Then Exit Sub
-                tmrAvvio.Dispose()
-                Try
-                    oAzione(f)
-                Catch ex As Exception
-                    oErrore = ex
-                End Try
-                f.Close()
-            End Sub
-            tmrAvvio.Start()
-        End Sub)
-        Messaggi.Clear()
-        cmd.PerformClick()
-        If oErrore IsNot Nothing Then Throw New Exception(oErrore.ToString(), oErrore)
-    End Sub
-
     Private Shared Sub Clicca(ByVal pct As PictureBox)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pct, {EventArgs.Empty})
     End Sub

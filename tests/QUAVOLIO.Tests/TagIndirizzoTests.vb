@@ -30,7 +30,7 @@ Public Class TagIndirizzoTests
                                                          f.cmdAssegnaIndirizzo.PerformClick()
                                                      End Sub)
                    frm.cmdNuovoIndirizzo.PerformClick()
-                   Assert.Equal({Global.QUAVOLIO.My.Resources.ResourceManager.GetString("ITA0204") & " 20"}, Messaggi)
+                   Assert.Equal({Testo("0204") & " 20"}, Messaggi)
 
                    frm.nudIndirizzoDa.Value = 20
                    frm.nudIndirizzoA.Value = 20
@@ -47,7 +47,7 @@ Public Class TagIndirizzoTests
                    frm.txtNumeroSerie.Text = "99 99 99"
                    AlDialogo(Of frmNuovoIndirizzoBM)(Sub(f) Throw New Exception("nessuno strumento deve rispondere"))
                    frm.cmdNuovoIndirizzo.PerformClick()
-                   Assert.Equal({Global.QUAVOLIO.My.Resources.ResourceManager.GetString("ITA0023")}, Messaggi)
+                   Assert.Equal({Testo("0023")}, Messaggi)
                End Sub)
     End Sub
 

@@ -18,6 +18,7 @@ Public Module UI
     Private m_objThread As Thread
     Private m_lstRisposte As New List(Of Func(Of Form, Boolean))
     Private m_tmrRisposte As System.Windows.Forms.Timer
+    Private m_oErroreDialogo As Exception
 
     ''' <summary>Runs oAzione on the UI thread and waits for it; its exceptions reach the caller.</summary>
     Public Sub Esegui(ByVal oAzione As Action)
@@ -91,6 +92,48 @@ Public Module UI
                 Exit Sub
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' When a T shows and no message box is open, runs oAzione on it from the UI loop (so the message
+    ''' boxes it opens get closed), then closes it if bChiudi. Disposing the timer cancels it; the first
+    ''' failure is kept for ApriDialogo.
+    ''' </summary>
+    Public Function AllApertura(Of T As Form)(ByVal oAzione As Action(Of T), Optional ByVal bChiudi As Boolean = True) As System.Windows.Forms.Timer
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                 If f Is Nothing OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible) Then Exit Sub
+                                 tmr.Stop()
+                                 Try
+                                     oAzione(f)
+                                 Catch ex As Exception
+                                     If m_oErroreDialogo Is Nothing Then m_oErroreDialogo = ex
+                                 End Try
+                                 If bChiudi Then f.Close()
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ''' <summary>Clicks cmd; once the T it opens has loaded, runs oAzione on it and closes it. Messaggi starts empty.</summary>
+    Public Sub ApriDialogo(Of T As Form)(ByVal cmd As Button, ByVal oAzione As Action(Of T))
+        m_oErroreDialogo = Nothing
+        Using tmr As System.Windows.Forms.Timer = AllApertura(oAzione)
+            Messaggi.Clear()
+            cmd.PerformClick()
+        End Using
+        If m_oErroreDialogo IsNot Nothing Then Throw New Exception(m_oErroreDialogo.ToString(), m_oErroreDialogo)
+    End Sub
+
+    ''' <summary>Gives frmAssegnaIP the Ethernet instrument's address.</summary>
+    Public Sub DaiIndirizzoIP(ByVal f As frmAssegnaIP)
+        Dim sParti() As String = IndirizzoIP.Split("."c)
+        f.txtIP1.Text = sParti(0)
+        f.txtIP2.Text = sParti(1)
+        f.txtIP3.Text = sParti(2)
+        f.txtIP4.Text = sParti(3)
+        f.cmdAssegnaIP.PerformClick()
     End Sub
 
     ''' <summary>The program's text for a resource code.</summary>
