@@ -11,7 +11,7 @@ Partial Public Class frmConfigConvertitore
         Dim s1 As Byte
         Dim s2 As Byte
         Dim s3 As Byte
-        Dim s5 As Byte
+        Dim s5 As Integer
         If MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage + "0027"), MsgBoxStyle.OkCancel, My.Resources.ResourceManager.GetString(g_sLanguage + "0028")) = MsgBoxResult.Ok Then
             res_write = True
             ' The input groups stay disabled for the whole write so the values cannot change while
@@ -20,8 +20,8 @@ Partial Public Class frmConfigConvertitore
             grpConfigAllarmi.Enabled = False
             grpUscite.Enabled = False
             grpCanMatematico.Enabled = False
-            ' Hysteresis is sent as a byte and capped at 50, so an entry of 75 is written as 50.
-            s5 = CByte(EmaCInt(txtIsteresi.Text))
+            ' Hysteresis is clamped to 0..50, so an entry of 75 is written as 50.
+            s5 = EmaCInt(txtIsteresi.Text)
             If s5 < 0 Then s5 = 0
             If s5 > 50 Then s5 = 50
             ' Single() throws if no entry, or more than one, matches both the selected input name
@@ -381,11 +381,17 @@ Partial Public Class frmConfigConvertitore
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 13, txtTrelease.Text, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
 
-                    ' Only EK_FREQ in this branch also writes outputs, using current start and
-                    ' voltage end at registers 9 and 10.
+                    ' Only EK_FREQ in this branch also writes outputs: current start and end at
+                    ' registers 9 and 89, voltage start and end at 90 and 10.
                     If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK_FREQ Then
                         If res_write Then
                             If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 9, EmaCInt(txtOutputCurrIS1.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                        End If
+                        If res_write Then
+                            If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 89, EmaCInt(txtOutputCurrFS1.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                        End If
+                        If res_write Then
+                            If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 90, EmaCInt(txtOutputTensIS1.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                         End If
 
                         If res_write Then

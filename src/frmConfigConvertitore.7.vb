@@ -78,8 +78,18 @@ Partial Public Class frmConfigConvertitore
         End If
 
         ' The reset comes only after every register write, and all those writes still go to the
-        ' old address. Only EK_FREQ fills the address, baud rate and parity controls; the form
-        ' takes them only after the reset, so later traffic uses them.
+        ' old address. Only EK_FREQ fills the address, baud rate and parity controls, written to
+        ' registers 1 and 2; the form takes them only after the reset, so later traffic uses them.
+        If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK_FREQ Then
+            If EseguiScritturaUniversale(m_objCOMPort, Me.InstrumentNumber, 1, CalcolaCodiceBaudParità(), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then
+                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0029"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+                Return False
+            End If
+            If EseguiScritturaUniversale(m_objCOMPort, Me.InstrumentNumber, 2, CInt(Me.txtConfigModbusAddress.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then
+                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0030"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+                Return False
+            End If
+        End If
         cmdResetStrumento_Click(Nothing, Nothing)
         If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK_FREQ Then
             InstrumentNumber = CShort(CInt(Me.txtConfigModbusAddress.Text))

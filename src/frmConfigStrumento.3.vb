@@ -322,6 +322,7 @@ Partial Public Class frmConfigStrumento
                 txtTemperatura.Enabled = False
                 lblCostTempoFiltroIIR.Enabled = False
                 txtCostTempoFiltroIIR.Enabled = False
+                chkCJC.Enabled = False
                 LoadDigitalTypes()
 
         End Select

@@ -128,11 +128,14 @@ Partial Public Class frmConfigStrumento
         End If
 
         ' The new address, speed and parity are adopted only after all writes. Every write above
-        ' therefore still reaches the device using its old settings.
+        ' therefore still reaches the device using its old settings. Speed and parity are
+        ' serial-line settings.
         InstrumentNumber = CInt(txtConfigModbusAddress.Text)
-        InstrumentBaud = CInt(cmbConfigBaudRate.Text)
-        If Not isEthernetInstrument Then m_objCOMPort.SetBaudRate(InstrumentBaud)
-        InstrumentParity = StringToIOParity(cmbConfigParita.Text)
+        If Not isEthernetInstrument Then
+            InstrumentBaud = CInt(cmbConfigBaudRate.Text)
+            m_objCOMPort.SetBaudRate(InstrumentBaud)
+            InstrumentParity = StringToIOParity(cmbConfigParita.Text)
+        End If
         MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0098"), MsgBoxStyle.Information, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
     End Sub
 

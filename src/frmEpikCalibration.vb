@@ -391,6 +391,13 @@ Public Class frmEpikCalibration
 
     End Sub
 
+    Private Sub cmdTuttiFloat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTuttiFloat.Click
+        ' Reads every enabled analog row through its own "Leggi" handler.
+        For Each bi As Button In New Button() {cmdAnalogFloatRead1, cmdAnalogFloatRead2, cmdAnalogFloatRead3, cmdAnalogFloatRead4, cmdAnalogFloatRead5, cmdAnalogFloatRead6, cmdAnalogFloatRead7, cmdAnalogFloatRead8}
+            If bi.Enabled Then DoReadAction(bi, e)
+        Next
+    End Sub
+
     Private Sub cmdTuttiOG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTuttiOG.Click
 
         Dim myVal As Integer

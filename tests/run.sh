@@ -16,7 +16,7 @@ bash stubs/instruments.sh start \
     --rtu "addr=5;hw=18;fw=120;sn=10 20 35;hr1=4;hr2=5;hr18=15;hrf7=10000;irf5=50" \
     --rtu "addr=6;hw=0x99;fw=120;sn=10 20 36;tag=VECCHIO" \
     --rtu "addr=7;hw=0x9A;fw=120;sn=10 20 37" \
-    --eth "hw=0xA0;fw=120;hr1=4;hr2=1;irf23=30;irf25=0.5"
+    --eth "hw=0xA0;fw=120;hr2=1;irf23=30;irf25=0.5"
 Xvfb ${QUAVOLIO_DISPLAY:-:97} -screen 0 1280x1024x24 >/dev/null 2>&1 &
 XVFB=$!
 trap 'bash stubs/instruments.sh stop; kill $XVFB' EXIT

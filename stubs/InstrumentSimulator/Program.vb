@@ -123,6 +123,10 @@ Module Program
         Dim objStrumento As Strumento = m_lstRtu.FirstOrDefault(Function(s) s.iIndirizzo = btFrame(0))
         If objStrumento Is Nothing Then Return Nothing
         Dim btPdu() As Byte = objStrumento.Rispondi(btFrame.Skip(1).Take(btFrame.Length - 3).ToArray(), True)
+        ' The reset (coil 1 set) moves the I/O modules (hardware code 128 and up) and the EK_FREQ (18),
+        ' which keep their address in holding register 2, to that address once they have answered.
+        Dim iHw As Integer = objStrumento.iInput(1) And &HFF, iNuovo As Integer = objStrumento.iHolding(2)
+        If btFrame(1) = 5 AndAlso btFrame(2) = 0 AndAlso btFrame(3) = 1 AndAlso btFrame(4) = &HFF AndAlso (iHw >= 128 OrElse iHw = 18) AndAlso iNuovo >= 1 AndAlso iNuovo <= 247 Then objStrumento.iIndirizzo = iNuovo
         ' The program reads back the whole write frame for function 16.
         If btPdu(0) = 16 Then Return btFrame
         Return ConCRC(New Byte() {btFrame(0)}.Concat(btPdu).ToArray())

@@ -91,6 +91,8 @@ Public Class ConvertitoriTests
                                          f.txtOutputCurrIS1.Text = "4000"
                                          f.cmbOutputInversCurr1.SelectedIndex = 1
                                          f.cmbOutputInversTens1.SelectedIndex = 0
+                                         f.txtIsteresi.Text = "300"
+                                         f.txtOutputTensIS1.Text = "1000"
                                          f.cmdDoWrite.PerformClick()
                                          Assert.Equal({Testo("0027"), Testo("0043"), Testo("0099")}, Messaggi)
 
@@ -98,10 +100,32 @@ Public Class ConvertitoriTests
                                          f.txtOutputCurrIS1.Text = ""
                                          f.cmbOutputInversCurr1.SelectedIndex = 0
                                          f.cmbOutputInversTens1.SelectedIndex = 1
+                                         f.txtIsteresi.Text = ""
+                                         f.txtOutputTensIS1.Text = ""
                                          f.cmdDoRead.PerformClick()
-                                         Assert.Equal({"Frequenza 0-1 kHz", "10", "1000", "4000"}, {f.cmbIngressoSelezionato1.Text, f.txtInizioScala1.Text, f.txtFondoScala1.Text, f.txtOutputCurrIS1.Text})
+                                         Assert.Equal({"Frequenza 0-1 kHz", "10", "1000", "4000", "50", "1000"}, {f.cmbIngressoSelezionato1.Text, f.txtInizioScala1.Text, f.txtFondoScala1.Text, f.txtOutputCurrIS1.Text, f.txtIsteresi.Text, f.txtOutputTensIS1.Text})
                                          Assert.Equal({1, 0}, {f.cmbOutputInversCurr1.SelectedIndex, f.cmbOutputInversTens1.SelectedIndex})
                                      End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Un_EK_FREQ_passa_all_indirizzo_scritto_e_vi_risponde()
+        Esegui(Sub()
+                   Dim frm As frmMain = FinestraPrincipale(5, 5)
+                   For Each iNuovo As Integer In {8, 5}
+                       Dim iVecchio As Integer = 13 - iNuovo, iDa As Integer = Log().Length
+                       SelezionaRiga(frm, iVecchio)
+                       ApriDialogo(frm.cmdConfigura, Sub(f As frmConfigConvertitore)
+                                                         Assert.Equal(CStr(iVecchio), f.txtConfigModbusAddress.Text)
+                                                         f.txtConfigModbusAddress.Text = iNuovo
+                                                         f.cmdDoWrite.PerformClick()
+                                                     End Sub)
+                       Dim sRichieste As String = String.Join(vbLf, Log(iDa))
+                       Assert.Contains("<- 0" & iVecchio & " 06 00 01 00 04", sRichieste)
+                       Assert.Contains("<- 0" & iVecchio & " 06 00 02 00 0" & iNuovo, sRichieste)
+                       Assert.Equal(CStr(iNuovo), CStr(frm.grdStrumenti.CurrentRow.Cells(frm.colIndirizzo.Index).Value))
+                   Next
                End Sub)
     End Sub
 
@@ -134,10 +158,10 @@ Public Class ConvertitoriTests
                                                                                 c.cmbInputType.SelectedIndex = 0
                                                                                 c.cmdTuttiOG.PerformClick()
                                                                                 c.cmdLeggiTipoIngresso.PerformClick()
-                                                                                c.cmdAnalogFloatRead1.PerformClick()
+                                                                                c.cmdTuttiFloat.PerformClick()
                                                                                 c.cmdTemp.PerformClick()
-                                                                                Assert.Equal({"-7", "1234", "PT100", Format(1.5, "0.###"), Format(24.5, "0.###"), "OK"},
-                                                                                             {c.txtOffsetI1.Text, c.txtGainI1.Text, c.cmbInputType.Text, c.txtAnalogFloatRead1.Text, c.txtTemp.Text, c.lblLastActionOutcome.Text})
+                                                                                Assert.Equal({"-7", "1234", "PT100", Format(1.5, "0.###"), "0", Format(24.5, "0.###"), "OK"},
+                                                                                             {c.txtOffsetI1.Text, c.txtGainI1.Text, c.cmbInputType.Text, c.txtAnalogFloatRead1.Text, c.txtAnalogFloatRead2.Text, c.txtTemp.Text, c.lblLastActionOutcome.Text})
                                                                                 Assert.True(c.chkCompensGiuntoFreddo.Checked)
 
                                                                                 c.cmdAvviaCalib.PerformClick()

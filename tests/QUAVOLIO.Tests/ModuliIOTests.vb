@@ -74,6 +74,7 @@ Public Class ModuliIOTests
             ApriDialogo(Of frmConfigStrumento)(frm.cmdConfigura, Sub(f)
                 Assert.Empty(Messaggi)
                 Assert.Equal({Color.Green, Color.Red, Color.Green}, {f.pctDigitalInputValue1, f.pctDigitalInputValue2, f.pctDigitalInputValue3}.Select(Function(p) p.BackColor))
+                Assert.False(f.chkCJC.Enabled)
                 f.txtCounter1.Text = "17"
                 f.cmbFronteInput2.SelectedIndex = 1
                 f.chkReadReset1.Checked = True
