@@ -19,7 +19,7 @@ Public Class clsCOMHandler
     ''' </summary>
     Private m_btFloatRequest() As Byte = New Byte(12) {}
     ''' <summary>
-    ''' Shared reply buffer. The largest reply read into it here is 13 bytes.
+    ''' Shared reply buffer. The largest reply read into it here is 9 bytes.
     ''' </summary>
     Private m_btResponse() As Byte = New Byte(199) {}
     Private m_btMultiData() As Byte
@@ -69,15 +69,19 @@ Public Class clsCOMHandler
 #Region "Port Operations"
 
     ''' <summary>
-    ''' Returns 0 when Read completes and -1 only on TimeoutException. Any other exception reaches
-    ''' the caller's own handler. ReadTimeout sets how long it waits.
+    ''' Returns 0 once all iExpectedBytes have arrived and -1 only on TimeoutException. Any other
+    ''' exception reaches the caller's own handler. ReadTimeout sets how long each wait lasts.
     ''' </summary>
     Private Function BlockingRead(ByVal iExpectedBytes As Short, ByVal m_btDestArray() As Byte) As Short
         Try
             ' Cleared first so bytes from an earlier reply cannot be taken as data for this one.
             System.Array.Clear(m_btDestArray, 0, m_btDestArray.Length)
 
-            m_objCOMPort.Read(m_btDestArray, 0, iExpectedBytes)
+            ' Read returns what has arrived so far, so it is called until the whole reply is in.
+            Dim iLetti As Integer = 0
+            Do While iLetti < iExpectedBytes
+                iLetti += m_objCOMPort.Read(m_btDestArray, iLetti, iExpectedBytes - iLetti)
+            Loop
 
             Return 0
         Catch e As TimeoutException
@@ -328,10 +332,13 @@ Public Class clsCOMHandler
             System.Threading.Thread.Sleep(100)
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
-            If BlockingRead(5 + m_btRequest(5) * 2, m_btResponse) = 0 Then
+            ' A coil or discrete input reply carries one data byte, a register reply two per
+            ' register.
+            Dim iLunghezzaRisposta As Integer = If(m_btRequest(1) <= 2, 6, 5 + m_btRequest(5) * 2)
+            If BlockingRead(iLunghezzaRisposta, m_btResponse) = 0 Then
 
                 '' Read Data Response
-                If Not Check_CRC16(m_btResponse, 5 + m_btRequest(5) * 2) Then Return -1
+                If Not Check_CRC16(m_btResponse, iLunghezzaRisposta) Then Return -1
 
                 Select Case oTipoRegistro
                     Case tagTipoRegistroModbus.SIGNED_DOUBLE_INPUT_REGISTER
@@ -481,7 +488,8 @@ Public Class clsCOMHandler
 
     ''' <summary>
     ''' Writes one value and returns 0 on success. It returns -2 on timeout or bad CRC, -3 on
-    ''' receive exception, and -1 on write error after a message box. An open failure is not caught.
+    ''' receive exception, and -1 on a reply that does not repeat the request or on write error
+    ''' after a message box. An open failure is not caught.
     ''' </summary>
     Function EseguiScrittura(ByVal iSerialeStrumento As Short, ByVal iNumRegistro As Integer, ByVal oValue As Object, ByVal oTipoRegistro As tagTipoRegistroModbus, Optional ByVal bisInstrumentReset As Boolean = False) As Short
 
@@ -577,11 +585,11 @@ Public Class clsCOMHandler
 
         Try
 
-            ' The float frame is 13 bytes, every other write 8. The reply is read at that same
-            ' length.
+            ' The float frame is 13 bytes, every other write 8. Every reply is 8 bytes: the
+            ' function 16 reply holds address, function, register and count, then the CRC.
             If oTipoRegistro = tagTipoRegistroModbus.FLOAT_HOLDING_REGISTER Then
                 m_objCOMPort.Write(m_btFloatRequest, 0, 13)
-                iSizeOfCommand = 13
+                iSizeOfCommand = 8
             Else
                 m_objCOMPort.Write(m_btRequest, 0, 8)
                 iSizeOfCommand = 8
@@ -605,8 +613,8 @@ Public Class clsCOMHandler
                         'Controllo sul CRC16 (se ha senso - Vedi manuale REV.1 del Luglio 2004 pag 10)
                         If Not Check_CRC16(m_btResponse, iSizeOfCommand) Then Return -2
 
-                        ' Check if Response compare is ok with request string. Exlcude last 2 byte of CRC16
-                        Return CompareArrays(m_btResponse, m_btResponse, iSizeOfCommand - 1)
+                        ' The reply must repeat the request's first six bytes; the CRC is left out.
+                        Return CompareArrays(m_btResponse, If(oTipoRegistro = tagTipoRegistroModbus.FLOAT_HOLDING_REGISTER, m_btFloatRequest, m_btRequest), iSizeOfCommand - 2)
                     Else
                         Return -2
                     End If

@@ -31,9 +31,10 @@ Public Class clsDataLog
     Dim m_TCPThreads(0) As Thread
 
     ''' <summary>
-    ''' Used by FloatFromLong: the bits are written as LongValue and read back as SingleValue.
+    ''' Used by FloatFromLong: the bits are written as LongValue and read back as SingleValue. Each
+    ''' polling thread has its own.
     ''' </summary>
-    Dim m_oConverter As DataUnionCLike
+    <ThreadStatic()> Shared m_oConverter As DataUnionCLike
 
     ''' <summary>
     ''' Flag per arrestare le comunicazioni modbus
@@ -155,12 +156,14 @@ Public Class clsDataLog
         ' first check.
         m_bKeepRunningThreads = True
         m_lstCOM = New List(Of clsSerialData)
+        m_TCPThreads = New Thread(0) {}
 
         For Each KeyDataLogElement As KeyValuePair(Of UInt16, clsDataLogElement) In m_dictDataLogELEMENTS
 
             If KeyDataLogElement.Value.isEthernetInstrument Then
 
-                If m_TCPThreads.Count > 1 Then ReDim Preserve m_TCPThreads(m_TCPThreads.Count)
+                ' The first thread takes the empty slot; each further one gets a new slot.
+                If m_TCPThreads(m_TCPThreads.Count - 1) IsNot Nothing Then ReDim Preserve m_TCPThreads(m_TCPThreads.Count)
                 m_TCPThreads(m_TCPThreads.Count - 1) = New Thread(AddressOf Me.DoTCPCommunication)
                 m_TCPThreads(m_TCPThreads.Count - 1).IsBackground = True
                 ' The element is passed as the thread argument. A background thread does not keep
@@ -251,7 +254,8 @@ Public Class clsDataLog
         ' 502 is the standard Modbus TCP port.
         oMasterTCP = New ModbusTCPLib.Master(objDataItem.IPAddress, 502, True)
 
-        Do While m_bKeepRunningThreads
+        ' A restart gives new threads, so a thread of an earlier start ends at its next pass.
+        Do While m_bKeepRunningThreads AndAlso m_TCPThreads.Contains(Thread.CurrentThread)
             For Each objChannel As clsModbusChannel In objDataItem.Strumento.ChannelsList
                 If objChannel.Aggiunto Then
                     ' Reset so that a read returning nothing shows up as Nothing, not as the

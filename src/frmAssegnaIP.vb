@@ -59,12 +59,13 @@ Public Class frmAssegnaIP
         Dim NewIP As System.Net.IPAddress = Nothing
 
         If IPAddress.TryParse(txtIP1.Text.Trim() & "." & txtIP2.Text.Trim() & "." & txtIP3.Text.Trim() & "." & txtIP4.Text.Trim(), NewIP) Then
-            ' This runs only after TryParse accepted the four joined parts. The caller reads these
-            ' properties once the result is OK.
-            IPCifra1 = CInt(txtIP1.Text.Trim())
-            IPCifra2 = CInt(txtIP2.Text.Trim())
-            IPCifra3 = CInt(txtIP3.Text.Trim())
-            IPCifra4 = CInt(txtIP4.Text.Trim())
+            ' This runs only after TryParse accepted the four joined parts, and keeps the bytes it
+            ' read, so a part such as "010" or "0x10" is stored as TryParse understood it. The
+            ' caller reads these properties once the result is OK.
+            IPCifra1 = NewIP.GetAddressBytes()(0)
+            IPCifra2 = NewIP.GetAddressBytes()(1)
+            IPCifra3 = NewIP.GetAddressBytes()(2)
+            IPCifra4 = NewIP.GetAddressBytes()(3)
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
             MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0101"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))

@@ -246,7 +246,10 @@ Public Class frmCalibrazione
                 lblCalibration03.Refresh()
 
                 ' SCRIVO 1 SU COIL CALIBRAZIONE
-                m_objCOMPort.EseguiScrittura(InstrumentNumber, m_btIndirizzoCoilCalibrazione, 1, tagTipoRegistroModbus.COIL, False)
+                If m_objCOMPort.EseguiScrittura(InstrumentNumber, m_btIndirizzoCoilCalibrazione, 1, tagTipoRegistroModbus.COIL, False) <> 0 Then
+                    FAIL()
+                    Exit Sub
+                End If
 
                 ' The UI is frozen for the whole pause, and no other step can be clicked
                 ' meanwhile.

@@ -83,10 +83,10 @@ Partial Public Class frmConfigConvertitore
                 txtOutputCurrFS1.Text = "0"
             End If
 
-            ' Raises the output end value by 1 when it is not above the start. For example, start
-            ' 4 and end 4 becomes end 5.
+            ' Sets the output end value one above the start when it is not above it. For example,
+            ' start 4 and end 4 becomes end 5, and start 20 with end 4 becomes end 21.
             If CInt(txtOutputCurrFS1.Text) <= CInt(txtOutputCurrIS1.Text) Then
-                txtOutputCurrFS1.Text = CInt(txtOutputCurrFS1.Text) + 1
+                txtOutputCurrFS1.Text = CInt(txtOutputCurrIS1.Text) + 1
             End If
 
             If CInt(txtOutputCurrIS2.Text) < 0 Then
@@ -96,7 +96,7 @@ Partial Public Class frmConfigConvertitore
                 txtOutputCurrFS2.Text = "0"
             End If
             If CInt(txtOutputCurrFS2.Text) <= CInt(txtOutputCurrIS2.Text) Then
-                txtOutputCurrFS2.Text = CInt(txtOutputCurrFS2.Text) + 1
+                txtOutputCurrFS2.Text = CInt(txtOutputCurrIS2.Text) + 1
             End If
             If CInt(txtOutputTensIS1.Text) < 0 Then
                 txtOutputTensIS1.Text = "0"
@@ -105,7 +105,7 @@ Partial Public Class frmConfigConvertitore
                 txtOutputTensFS1.Text = "0"
             End If
             If CInt(txtOutputTensFS1.Text) <= CInt(txtOutputTensIS1.Text) Then
-                txtOutputTensFS1.Text = CInt(txtOutputTensFS1.Text) + 1
+                txtOutputTensFS1.Text = CInt(txtOutputTensIS1.Text) + 1
             End If
             If CInt(txtOutputTensIS2.Text) < 0 Then
                 txtOutputTensIS2.Text = "0"
@@ -114,7 +114,7 @@ Partial Public Class frmConfigConvertitore
                 txtOutputTensFS2.Text = "0"
             End If
             If CInt(txtOutputTensFS2.Text) <= CInt(txtOutputTensIS2.Text) Then
-                txtOutputTensFS2.Text = CInt(txtOutputTensFS2.Text) + 1
+                txtOutputTensFS2.Text = CInt(txtOutputTensIS2.Text) + 1
             End If
             'inizio / Fondo scala
             If CInt(txtFondoScala1.Text) <= CInt(txtInizioScala1.Text) Then

@@ -181,6 +181,7 @@ Partial Public Class frmConfigConvertitore
                     dlgCalibration.ShowDialog(Me)
                     dlgCalibration.Dispose()
                 End If
+                dlgPW.Dispose()
                 ' The count restarts after each prompt, whether or not the password was accepted.
                 m_btRCCount = 0
             End If

@@ -397,9 +397,13 @@ Partial Public Class frmConfigStrumento
 
             If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8RLY Or _
              InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8RLY_ETH Or _
-             InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8O_SLIM) Then
+             InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8O_SLIM Or _
+             InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I Or _
+             InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I_ETH Or _
+             InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O Or _
+             InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O_ETH) Then
 
-                ' The relay models and EI8O_SLIM add indicators 3 to 8, for eight in all.
+                ' The relay models, EI8O_SLIM and the 16-channel models add indicators 3 to 8.
                 pctDigitalInputValue3.BackColor = Color.Red
                 pctDigitalInputValue4.BackColor = Color.Red
                 pctDigitalInputValue5.BackColor = Color.Red
@@ -410,7 +414,7 @@ Partial Public Class frmConfigStrumento
         End If
 
         ' EI8I8O and EI8I8O_ETH get indicators 1-2 and 9-16 but not 3-8, because they are absent
-        ' from the relay and output list above.
+        ' from the list above.
         If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I8O Or _
                  InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I Or _
                  InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O Or _

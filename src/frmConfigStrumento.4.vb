@@ -447,6 +447,11 @@ Partial Public Class frmConfigStrumento
                                     cmbFronteInput1, _
                                     cmbFronteInput2, _
                                     cmbFronteInput3, _
+                                    cmbFronteInput4, _
+                                    cmbFronteInput5, _
+                                    cmbFronteInput6, _
+                                    cmbFronteInput7, _
+                                    cmbFronteInput8, _
                                     cmbFronteInput9, _
                                     cmbFronteInput10, _
                                     cmbFronteInput11, _
@@ -634,6 +639,11 @@ Partial Public Class frmConfigStrumento
                                     cmbFronteInput1, _
                                     cmbFronteInput2, _
                                     cmbFronteInput3, _
+                                    cmbFronteInput4, _
+                                    cmbFronteInput5, _
+                                    cmbFronteInput6, _
+                                    cmbFronteInput7, _
+                                    cmbFronteInput8, _
                                     cmbFronteInput9, _
                                     cmbFronteInput10, _
                                     cmbFronteInput11, _

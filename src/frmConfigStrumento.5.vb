@@ -24,108 +24,113 @@ Partial Public Class frmConfigStrumento
             txtConfigModbusAddress.Text = "1"
         End If
 
-        tmrBlinkScriviGeneral.Enabled = False
+        ' The port opened above is closed in Finally, also after a failed step or a text that
+        ' does not convert.
+        Try
+            tmrBlinkScriviGeneral.Enabled = False
 
-        'SCRITTURA REGISTRO DI CONFIGURAZIONE STRUMENTO
-        If (Not isEthernetInstrument) Then
-            ' Baud rate and parity are serial-line settings, so register 1 is written only when
-            ' the instrument is not on the network.
-            iBaudParita = CalcolaCodiceBaudParità(cmbConfigBaudRate, cmbConfigParita)
-            If EseguiScritturaUniversale(1, iBaudParita, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0 Then
-                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0029"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
-                Exit Sub
-            End If
-        End If
-
-        'SCRITTURA MODBUS ADDRESS STRUMENTO
-        If (EseguiScritturaUniversale(2, CInt(txtConfigModbusAddress.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0) Then
-            MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0030"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
-            Exit Sub
-        End If
-
-        'SCRITTURA COIL PER FUNZIONAMENTO ANALOGICA FONDOSCALA/PERCENTUALE------------------------------------------
-        iValue = 0
-        ' Coil 4 is written only while the box is enabled; an unchecked box writes 0.
-        If (radAnalogLimit.Enabled = True) Then
-            If (radAnalogLimit.Checked = True) Then
-                iValue = 1
-            End If
-            If (EseguiScritturaUniversale(4, iValue, tagTipoRegistroModbus.COIL) <> 0) Then
-                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0031"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
-                Exit Sub
-            End If
-        End If
-        '-------------------------------------------------------------------------------------------------------------
-
-        'SCRITTURA REGISTRO DI FILTRAGGIO DEL SEGNALE------------------------------------------------------------------
-        If (txtCostTempoFiltroIIR.Enabled = True) Then
-            'scrittura registro di filtraggio del segnale
-            nPasso = CInt(txtCostTempoFiltroIIR.Text) \ 25
-            ' The value is sent in steps of 25, clamped to 2..120 steps, so only 50 to 3000 reach
-            ' the device. Example: 310 \ 25 = 12 steps, shown as 300 on the next read; 30 gives 1
-            ' step, which is raised to 2.
-            If (nPasso < 2) Then nPasso = 2
-            If (nPasso > 120) Then nPasso = 120
-            If ((InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4A_SLIM_A) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4A_SLIM_V) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4R_SLIM) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4T_SLIM) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4T_ISO_SLIM) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_V) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_I) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_V_ETH) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_I_ETH) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R_ETH) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T) OrElse
-                (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T_ETH)) Then
-                ' Written for the same types EseguiLetturaGenerale reads the filter from.
-                If (EseguiScritturaUniversale(m_btIIRAddress, nPasso, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0) Then
-                    MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0082"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+            'SCRITTURA REGISTRO DI CONFIGURAZIONE STRUMENTO
+            If (Not isEthernetInstrument) Then
+                ' Baud rate and parity are serial-line settings, so register 1 is written only when
+                ' the instrument is not on the network.
+                iBaudParita = CalcolaCodiceBaudParità(cmbConfigBaudRate, cmbConfigParita)
+                If EseguiScritturaUniversale(1, iBaudParita, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0 Then
+                    MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0029"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
                     Exit Sub
                 End If
             End If
-        End If
-        '-------------------------------------------------------------------------------------------------------------
 
-
-        'SCRITTURA CJC ABILITABILE/NON ABILITABILE-------------------------------------------------------------------------
-        If chkCJC.Enabled Then
-            bAddress = 0
-            If chkCJC.Checked Then
-                bAddress = 1
-            End If
-            ' Unlike the other steps, a failure here only warns, and the remaining writes
-            ' continue.
-            If (EseguiScritturaUniversale(5, bAddress, tagTipoRegistroModbus.COIL) <> 0) Then
-                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0082"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
-            End If
-        End If
-        '-------------------------------------------------------------------------------------------------------------
-
-        'SCRITTURA TIPO DI INGRESSO ANALOGICO (0-20mA 4-20mA 0-10V...)
-        If (cmbAnalogInputType.Enabled) Then
-            ' The selected list position is written as the register value, so the list order must
-            ' match the device's input-type codes.
-            If EseguiScritturaUniversale(m_btAnInputTypeAddress, cmbAnalogInputType.SelectedIndex, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0 Then
-                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0032"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+            'SCRITTURA MODBUS ADDRESS STRUMENTO
+            If (EseguiScritturaUniversale(2, CInt(txtConfigModbusAddress.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0) Then
+                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0030"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
                 Exit Sub
             End If
-        End If
 
-        ' The colour comes from discrete input 1 at the last serial read; the message chosen here
-        ' depends on it.
-        If pctInitState.BackColor = Color.Green Then
-            MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0033") & vbCrLf & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0034") & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0035") & vbCrLf & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0036") & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0037") & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0038"), MsgBoxStyle.Exclamation, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
-        Else
-            MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0081"), MsgBoxStyle.Exclamation, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
-        End If
+            'SCRITTURA COIL PER FUNZIONAMENTO ANALOGICA FONDOSCALA/PERCENTUALE------------------------------------------
+            iValue = 0
+            ' Coil 4 is written only while the box is enabled; an unchecked box writes 0.
+            If (radAnalogLimit.Enabled = True) Then
+                If (radAnalogLimit.Checked = True) Then
+                    iValue = 1
+                End If
+                If (EseguiScritturaUniversale(4, iValue, tagTipoRegistroModbus.COIL) <> 0) Then
+                    MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0031"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+                    Exit Sub
+                End If
+            End If
+            '-------------------------------------------------------------------------------------------------------------
 
-        Call Reset(True)
+            'SCRITTURA REGISTRO DI FILTRAGGIO DEL SEGNALE------------------------------------------------------------------
+            If (txtCostTempoFiltroIIR.Enabled = True) Then
+                'scrittura registro di filtraggio del segnale
+                nPasso = CInt(txtCostTempoFiltroIIR.Text) \ 25
+                ' The value is sent in steps of 25, clamped to 2..120 steps, so only 50 to 3000 reach
+                ' the device. Example: 310 \ 25 = 12 steps, shown as 300 on the next read; 30 gives 1
+                ' step, which is raised to 2.
+                If (nPasso < 2) Then nPasso = 2
+                If (nPasso > 120) Then nPasso = 120
+                If ((InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4A_SLIM_A) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4A_SLIM_V) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4R_SLIM) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4T_SLIM) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4T_ISO_SLIM) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_V) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_I) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_V_ETH) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_I_ETH) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R_ETH) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T) OrElse
+                    (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T_ETH)) Then
+                    ' Written for the same types EseguiLetturaGenerale reads the filter from.
+                    If (EseguiScritturaUniversale(m_btIIRAddress, nPasso, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0) Then
+                        MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0082"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+                        Exit Sub
+                    End If
+                End If
+            End If
+            '-------------------------------------------------------------------------------------------------------------
 
-        If isEthernetInstrument = False Then
-            m_objCOMPort.ClosePort()
-        End If
+
+            'SCRITTURA CJC ABILITABILE/NON ABILITABILE-------------------------------------------------------------------------
+            If chkCJC.Enabled Then
+                bAddress = 0
+                If chkCJC.Checked Then
+                    bAddress = 1
+                End If
+                ' Unlike the other steps, a failure here only warns, and the remaining writes
+                ' continue.
+                If (EseguiScritturaUniversale(5, bAddress, tagTipoRegistroModbus.COIL) <> 0) Then
+                    MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0082"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+                End If
+            End If
+            '-------------------------------------------------------------------------------------------------------------
+
+            'SCRITTURA TIPO DI INGRESSO ANALOGICO (0-20mA 4-20mA 0-10V...)
+            If (cmbAnalogInputType.Enabled) Then
+                ' The selected list position is written as the register value, so the list order must
+                ' match the device's input-type codes.
+                If EseguiScritturaUniversale(m_btAnInputTypeAddress, cmbAnalogInputType.SelectedIndex, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0 Then
+                    MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0032"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+                    Exit Sub
+                End If
+            End If
+
+            ' The colour comes from discrete input 1 at the last serial read; the message chosen here
+            ' depends on it.
+            If pctInitState.BackColor = Color.Green Then
+                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0033") & vbCrLf & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0034") & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0035") & vbCrLf & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0036") & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0037") & vbCrLf & My.Resources.ResourceManager.GetString(g_sLanguage & "0038"), MsgBoxStyle.Exclamation, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+            Else
+                MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0081"), MsgBoxStyle.Exclamation, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
+            End If
+
+            Call Reset(True)
+
+        Finally
+            If isEthernetInstrument = False Then
+                m_objCOMPort.ClosePort()
+            End If
+        End Try
 
         ' The new address, speed and parity are adopted only after all writes. Every write above
         ' therefore still reaches the device using its old settings. Speed and parity are

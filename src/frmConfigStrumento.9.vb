@@ -67,19 +67,19 @@ Partial Public Class frmConfigStrumento
             SlopeToInt(cmbFronteInput7.Text) * 2 + SlopeToInt(cmbFronteInput8.Text)
         ' Seleziona lettura e azzeramento
         iReadReset = _
-            CType(chkReadReset1.Checked, Int16) * 128 + CType(chkReadReset2.Checked, Int16) * 64 + _
-            CType(chkReadReset3.Checked, Int16) * 32 + CType(chkReadReset4.Checked, Int16) * 16 + _
-            CType(chkReadReset5.Checked, Int16) * 8 + CType(chkReadReset6.Checked, Int16) * 4 + _
-            CType(chkReadReset7.Checked, Int16) * 2 + CType(chkReadReset8.Checked, Int16)
+            chkReadReset1.CheckState * 128 + chkReadReset2.CheckState * 64 + _
+            chkReadReset3.CheckState * 32 + chkReadReset4.CheckState * 16 + _
+            chkReadReset5.CheckState * 8 + chkReadReset6.CheckState * 4 + _
+            chkReadReset7.CheckState * 2 + chkReadReset8.CheckState
         ' Stato uscite dopo la chiusura dall'applicazione
         iOutputStartState = _
-            CType(chkOutputStartState1.Checked, Int16) * 128 + CType(chkOutputStartState2.Checked, Int16) * 64 + _
-            CType(chkOutputStartState3.Checked, Int16) * 32 + CType(chkOutputStartState4.Checked, Int16) * 16 + _
-            CType(chkOutputStartState5.Checked, Int16) * 8 + CType(chkOutputStartState6.Checked, Int16) * 4 + _
-            CType(chkOutputStartState7.Checked, Int16) * 2 + CType(chkOutputStartState8.Checked, Int16)
+            chkOutputStartState1.CheckState * 128 + chkOutputStartState2.CheckState * 64 + _
+            chkOutputStartState3.CheckState * 32 + chkOutputStartState4.CheckState * 16 + _
+            chkOutputStartState5.CheckState * 8 + chkOutputStartState6.CheckState * 4 + _
+            chkOutputStartState7.CheckState * 2 + chkOutputStartState8.CheckState
         ' Relay 1 goes in bit 1 and relay 2 in bit 0. This register is written for every
         ' instrument type.
-        iReset = CType(chkReleInitialStatus1.Checked, Int16) * 2 + CType(chkReleInitialStatus2.Checked, Int16)
+        iReset = chkReleInitialStatus1.CheckState * 2 + chkReleInitialStatus2.CheckState
 
         ' Scrittura dati
         If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I_SLIM Or InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_SLIM Then

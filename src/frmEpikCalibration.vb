@@ -148,8 +148,8 @@ Public Class frmEpikCalibration
                 ' This list of slim models must stay the same as the one checked in
                 ' frmEpikCalibration_Load.
                 If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EKA_SLIM OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EKR_SLIM OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EKT_SLIM OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK1NR_SLIM OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK1NR_LP_SLIM) Then
-                    ' Slim models get ten analog entries and a count of 5. DoWriteAction still
-                    ' reads only indices 0 to 3 for the offset buttons and 4 to 7 for the gain
+                    ' Slim models get ten analog entries and a count of 5. DoWriteAction reads
+                    ' indices 0 to 3 and 8 for the offset buttons, 4 to 7 and 9 for the gain
                     ' buttons.
                     m_btReg_AnalogGainOffset = New Byte() {11, 12, 13, 14, 19, 20, 21, 22, 23, 24}
                     m_btAnalogGainOffset = 5
@@ -302,6 +302,7 @@ Public Class frmEpikCalibration
                 btCode = m_btReg_AnalogGainOffset(3)
 
             Case cmdAnaOffset5.Name
+                btCode = m_btReg_AnalogGainOffset(8)
 
             Case cmdAnaOffset6.Name
 
@@ -323,6 +324,7 @@ Public Class frmEpikCalibration
                 btCode = m_btReg_AnalogGainOffset(7)
 
             Case cmdAnaGain5.Name
+                btCode = m_btReg_AnalogGainOffset(9)
 
             Case cmdAnaGain6.Name
 

@@ -5,8 +5,12 @@ Public Class frmRealTimeData
     Private m_objSync As New Object()
 
     Private Sub frmRealTimeData_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Every close is cancelled, so this form and its grid stay alive to receive updates.
-        e.Cancel = True
+        ' A close by the user is cancelled and the form hidden, so it and its grid stay alive to
+        ' receive updates. Any other close (the application ending, Windows shutting down) goes on.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDatiDatalog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

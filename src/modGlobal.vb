@@ -297,9 +297,9 @@ Public Module modGlobal
     Public Function EmaCDbl(ByVal oValue) As Double
         Try
             If (IsNumeric(oValue)) Then
-                ' The dot is turned into a comma before the implicit conversion to Double, which
-                ' then follows the current culture's parsing.
-                Return (Replace(oValue, ".", ","))
+                ' The dot is turned into the current culture's decimal separator before the
+                ' implicit conversion to Double, which then follows that culture's parsing.
+                Return (Replace(oValue, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
             Else
                 Return (0)
             End If
@@ -502,7 +502,7 @@ Public Module modGlobal
             Case tagHWCODE_EpikInstrument.HWCODE_EI8R_ETH
                 Return "EI8R ETH"
             Case tagHWCODE_EpikInstrument.HWCODE_EI8T_ETH
-                Return "EI8T ETH        "
+                Return "EI8T ETH"
             Case tagHWCODE_EpikInstrument.HWCODE_EI8I8O_ETH
                 Return "EI8I8O ETH"
             Case tagHWCODE_EpikInstrument.HWCODE_EI16I_ETH
@@ -818,7 +818,9 @@ Public Module modGlobal
             End If
         Loop While (iRet <> 0 AndAlso iTentativi <> 3)
 
-        Return (iRet)
+        ' Every failure (write error, timeout or bad CRC, receive error) is returned as -1, the
+        ' value the converter window checks.
+        Return If(iRet = 0, 0, -1)
     End Function
 
     'devo avere elenco seriali

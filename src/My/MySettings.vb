@@ -48,6 +48,16 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        ''' <summary>
+        ''' The service calibration password, from the application's configuration file.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute()> _
+        Public ReadOnly Property PasswordAssistenza() As String
+            Get
+                Return CType(Me("PasswordAssistenza"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -9,10 +9,15 @@ Class ClientSocket
     Private m_objTCPClient As New System.Net.Sockets.TcpClient
 
     Public Function Connect(ByVal sIP As String, ByVal iPort As UInt16, ByVal timeoutMSec As Integer) As System.Net.Sockets.Socket
-        TimeoutObject.Reset()
-        socketexception = Nothing
+        ' The earlier client is closed and replaced before the event is reset, so a late callback
+        ' of its attempt can no longer touch this one.
+        SyncLock TimeoutObject
+            m_objTCPClient.Close()
+            m_objTCPClient = New System.Net.Sockets.TcpClient()
+            TimeoutObject.Reset()
+            socketexception = Nothing
+        End SyncLock
 
-        m_objTCPClient = New System.Net.Sockets.TcpClient()
         m_objTCPClient.BeginConnect(sIP, iPort, New AsyncCallback(AddressOf CallBackMethod), m_objTCPClient)
         ' WaitOne returns False only if the callback has not signalled within timeoutMSec. The
         ' callback signals on failure as well as success, so True does not mean connected.
@@ -26,28 +31,32 @@ Class ClientSocket
             End If
         Else
             ' Closing ends the pending attempt. Its callback can still run later and will land in
-            ' the Catch.
+            ' the Catch, or be ignored once a new attempt has started.
             m_objTCPClient.Close()
             Throw New TimeoutException("TimeOut Exception")
         End If
     End Function
 
     Private Sub CallBackMethod(ByVal asyncresult As IAsyncResult)
-        Try
-            IsConnectionSuccessful = False
-            Dim tcpclient As System.Net.Sockets.TcpClient = asyncresult.AsyncState
-            If tcpclient.Client IsNot Nothing Then
-                tcpclient.EndConnect(asyncresult)
-                IsConnectionSuccessful = True
-            End If
+        ' Only the callback of the current attempt sets the flag and the event.
+        SyncLock TimeoutObject
+            If asyncresult.AsyncState IsNot m_objTCPClient Then Return
+            Try
+                IsConnectionSuccessful = False
+                Dim tcpclient As System.Net.Sockets.TcpClient = asyncresult.AsyncState
+                If tcpclient.Client IsNot Nothing Then
+                    tcpclient.EndConnect(asyncresult)
+                    IsConnectionSuccessful = True
+                End If
 
-        Catch ex As Exception
-            IsConnectionSuccessful = False
-            socketexception = ex
-        Finally
-            ' Signalled in Finally so Connect is released whatever EndConnect does.
-            TimeoutObject.Set()
-        End Try
+            Catch ex As Exception
+                IsConnectionSuccessful = False
+                socketexception = ex
+            Finally
+                ' Signalled in Finally so Connect is released whatever EndConnect does.
+                TimeoutObject.Set()
+            End Try
+        End SyncLock
     End Sub
 
     Public Sub Dispose()

@@ -6,7 +6,8 @@
 '   SPEC: "key=value;..." with addr=N (RTU address), hw=N, fw=N (input register 1 = fw*256+hw),
 '   sn=B B B (serial number bytes: decimal, else hex), tag=TEXT (holding 121..128, space-padded),
 '   irN=V, hrN=V (input/holding register N), coN=0|1, diN=0|1 (coil/discrete input N),
-'   irfN=F, hrfN=F (a float: low word in register N, high word in N+1). Numbers decimal or 0x hex.
+'   irfN=F, hrfN=F (a float: low word in register N, high word in N+1), ms=N (its RTU replies go out
+'   one byte every N ms, as on a slow line). Numbers decimal or 0x hex.
 ' Each request and reply is logged, in hex, to stdout.
 Imports System.IO
 Imports System.Net
@@ -105,8 +106,12 @@ Module Program
                     btRisposta = RispostaRtu(btFrame)
                 End SyncLock
                 If btRisposta IsNot Nothing Then
-                    fsPty.Write(btRisposta, 0, btRisposta.Length)
-                    fsPty.Flush()
+                    Dim iMs As Integer = m_lstRtu.Where(Function(s) s.iIndirizzo = btFrame(0)).Select(Function(s) s.iMsByte).FirstOrDefault()
+                    For Each btByte As Byte In btRisposta
+                        If iMs > 0 Then Thread.Sleep(iMs)
+                        fsPty.WriteByte(btByte)
+                        fsPty.Flush()
+                    Next
                 End If
                 Log("RTU " & If(btFrame(0) = &HFF, "FF", btFrame(0).ToString()) & " <- " & EsaHex(btFrame) & " | -> " & If(btRisposta Is Nothing, "(no reply)", EsaHex(btRisposta)))
             Loop
@@ -122,13 +127,11 @@ Module Program
         End If
         Dim objStrumento As Strumento = m_lstRtu.FirstOrDefault(Function(s) s.iIndirizzo = btFrame(0))
         If objStrumento Is Nothing Then Return Nothing
-        Dim btPdu() As Byte = objStrumento.Rispondi(btFrame.Skip(1).Take(btFrame.Length - 3).ToArray(), True)
+        Dim btPdu() As Byte = objStrumento.Rispondi(btFrame.Skip(1).Take(btFrame.Length - 3).ToArray())
         ' The reset (coil 1 set) moves the I/O modules (hardware code 128 and up) and the EK_FREQ (18),
         ' which keep their address in holding register 2, to that address once they have answered.
         Dim iHw As Integer = objStrumento.iInput(1) And &HFF, iNuovo As Integer = objStrumento.iHolding(2)
         If btFrame(1) = 5 AndAlso btFrame(2) = 0 AndAlso btFrame(3) = 1 AndAlso btFrame(4) = &HFF AndAlso (iHw >= 128 OrElse iHw = 18) AndAlso iNuovo >= 1 AndAlso iNuovo <= 247 Then objStrumento.iIndirizzo = iNuovo
-        ' The program reads back the whole write frame for function 16.
-        If btPdu(0) = 16 Then Return btFrame
         Return ConCRC(New Byte() {btFrame(0)}.Concat(btPdu).ToArray())
     End Function
 
@@ -164,7 +167,7 @@ Module Program
                     If btPdu Is Nothing Then Exit Do
                     Dim btRisposta() As Byte
                     SyncLock m_oLock
-                        btRisposta = m_objEth.Rispondi(btPdu, False)
+                        btRisposta = m_objEth.Rispondi(btPdu)
                     End SyncLock
                     Dim iLen As Integer = btRisposta.Length + 1
                     Dim btTutto() As Byte = btTesta.Take(4).Concat(New Byte() {iLen >> 8, iLen And &HFF, btTesta(6)}).Concat(btRisposta).ToArray()

@@ -4,6 +4,7 @@ Imports System.Text.RegularExpressions
 
 Public Class Strumento
     Public iIndirizzo As Integer = 1
+    Public iMsByte As Integer = 0
     Public btSN() As Byte = New Byte(2) {}
     Public bCoil(65535) As Boolean
     Public bDiscreti(65535) As Boolean
@@ -25,6 +26,8 @@ Public Class Strumento
                 iHw = Numero(sValore)
             ElseIf sChiave = "fw" Then
                 iFw = Numero(sValore)
+            ElseIf sChiave = "ms" Then
+                iMsByte = Numero(sValore)
             ElseIf sChiave = "sn" Then
                 Dim sToken() As String = sValore.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                 For i As Integer = 0 To 2
@@ -66,9 +69,8 @@ Public Class Strumento
         iTabella(iReg + 1) = lBits >> 16
     End Sub
 
-    ' Answers one request PDU (function code first) with the reply PDU. bRtu pads the bit replies
-    ' of functions 1 and 2 to whole registers, as the program reads a single bit as 7 bytes.
-    Function Rispondi(ByVal btPdu() As Byte, ByVal bRtu As Boolean) As Byte()
+    ' Answers one request PDU (function code first) with the reply PDU.
+    Function Rispondi(ByVal btPdu() As Byte) As Byte()
         Dim btFunz As Byte = btPdu(0)
         Dim iInizio As Integer = btPdu(1) * 256 + btPdu(2)
         Dim iValore As Integer = btPdu(3) * 256 + btPdu(4)
@@ -76,7 +78,7 @@ Public Class Strumento
         Select Case btFunz
             Case 1, 2
                 Dim bBit() As Boolean = If(btFunz = 1, bCoil, bDiscreti)
-                Dim iByte As Integer = If(bRtu, 2 * ((iValore + 15) \ 16), (iValore + 7) \ 8)
+                Dim iByte As Integer = (iValore + 7) \ 8
                 Dim btDati(iByte - 1) As Byte
                 For i As Integer = 0 To iValore - 1
                     If bBit((iInizio + i) And &HFFFF) Then btDati(i \ 8) = btDati(i \ 8) Or CByte(1 << (i Mod 8))

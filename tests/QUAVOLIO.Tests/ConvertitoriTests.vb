@@ -50,6 +50,13 @@ Public Class ConvertitoriTests
                                                       {f.cmbIngressoSelezionato1.Text, f.txtInizioScala1.Text, f.txtFondoScala1.Text, f.cmbTipoSoglia.Text, f.txtSoglia.Text, f.txtOutputTensFS1.Text, f.txtTempoFiltroAntirimbalzo.Text, f.txtCostTempoFiltroIIR.Text})
                                          Assert.Equal({1, 1}, {f.cmbOutputInversCurr1.SelectedIndex, f.cmbWireBreak.SelectedIndex})
                                          Assert.True(f.chkMisuraRes2fili1.Checked)
+
+                                         ' The converter stops answering: the first failed write ends the sequence.
+                                         f.InstrumentNumber = 9
+                                         Messaggi.Clear()
+                                         f.cmdDoWrite.PerformClick()
+                                         Assert.Equal({Testo("0027"), Testo("0046")}, Messaggi)
+                                         f.InstrumentNumber = 4
                                      End Sub)
                    Assert.Contains(Log(iDa), Function(l) l.Contains("<- 04 05 00 01 FF 00"))
                End Sub)
@@ -103,7 +110,7 @@ Public Class ConvertitoriTests
                                          f.txtIsteresi.Text = ""
                                          f.txtOutputTensIS1.Text = ""
                                          f.cmdDoRead.PerformClick()
-                                         Assert.Equal({"Frequenza 0-1 kHz", "10", "1000", "4000", "50", "1000"}, {f.cmbIngressoSelezionato1.Text, f.txtInizioScala1.Text, f.txtFondoScala1.Text, f.txtOutputCurrIS1.Text, f.txtIsteresi.Text, f.txtOutputTensIS1.Text})
+                                         Assert.Equal({"Frequenza 0-1 kHz", "10", "1000", "4000", "4001", "50", "1000"}, {f.cmbIngressoSelezionato1.Text, f.txtInizioScala1.Text, f.txtFondoScala1.Text, f.txtOutputCurrIS1.Text, f.txtOutputCurrFS1.Text, f.txtIsteresi.Text, f.txtOutputTensIS1.Text})
                                          Assert.Equal({1, 0}, {f.cmbOutputInversCurr1.SelectedIndex, f.cmbOutputInversTens1.SelectedIndex})
                                      End Sub)
                End Sub)
@@ -182,6 +189,22 @@ Public Class ConvertitoriTests
                    For Each sFrame As String In {"04 05 00 0A FF 00", "04 05 00 0B FF 00", "04 05 00 13 FF 00", "04 05 00 0A 00 00", "04 05 00 01 FF 00"}
                        Assert.Contains(sLog, Function(l) l.Contains("<- " & sFrame))
                    Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Offset_e_guadagno_dell_analogico_5_di_un_modello_slim_raggiungono_i_loro_coil()
+        Esegui(Sub()
+                   Dim objCOM As New clsCOMHandler(Porta, 9600, IO.Ports.Parity.None, False, 300)
+                   Dim c As New frmEpikCalibration With {.InstrumentNumber = 4, .InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EKA_SLIM}
+                   c.PassCommObj(objCOM)
+                   c.Setup()
+                   c.Show()
+                   Dim iDa As Integer = Log().Length
+                   c.cmdAnaOffset5.PerformClick()
+                   c.cmdAnaGain5.PerformClick()
+                   objCOM.Dispose()
+                   Assert.Equal({"04 05 00 17 FF 00", "04 05 00 18 FF 00"}, Log(iDa).Select(Function(l) l.Substring(l.IndexOf("<- ") + 3, 17)))
                End Sub)
     End Sub
 

@@ -91,6 +91,11 @@ Public Class DataLogTests
                        Dim sRighe() As String = {sSeriale & "Ingressi|-24576|OK", sSeriale & "Contatore 1|0|OK", "EI8A-V ETH|" & IndirizzoIP & "|Ingresso 1|0.5|OK"}
                        Attendi(Function() Righe().SequenceEqual(sRighe), 10)
                        Assert.Equal(Color.LightGreen, DatiRT().grdStrumData(DatiRT().colStatus.Index, 0).Style.BackColor)
+                       ' Closed by the user, the window hides and keeps its rows; the button shows it again.
+                       DatiRT().Close()
+                       Assert.False(DatiRT().Visible)
+                       frm.cmdDatiRealTime.PerformClick()
+                       Assert.True(DatiRT().Visible)
 
                        Grafica(2)
                        Dim oPannello As ZedGraph.GraphPane = frm.zgcGrafico.GraphPane

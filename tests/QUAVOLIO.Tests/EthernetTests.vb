@@ -57,7 +57,7 @@ Public Class EthernetTests
                 f.cmdAssegnaIP.PerformClick()
                 Assert.Equal({Testo("0101")}, Messaggi)
                 Assert.True(f.Visible)
-                DaiIndirizzoIP(f)
+                DaiIndirizzoIP(f, True)
             End Sub)
             SelezionaRiga(frm, IndirizzoIP)
             Assert.Equal({"EI8A-V ETH", "1.2"}, {frm.colModello, frm.colFirmware}.Select(Function(c) frm.grdStrumenti.CurrentRow.Cells(c.Index).Value))

@@ -50,6 +50,19 @@ Public Class RicercaTests
         Assert.Equal(0, objCOM.EseguiRichiesta(oValore, 1, 40, tagTipoRegistroModbus.FLOAT_HOLDING_REGISTER))
         Assert.Equal(-3.5F, oValore)
         Assert.Equal(-1, objCOM.EseguiRichiesta(oValore, 3, 1, tagTipoRegistroModbus.UNSIGNED_INPUT_REGISTER))
+        ' A reply still arriving after the pause before the read, as on a slow line.
+        Assert.Equal(0, objCOM.EseguiRichiesta(oValore, 11, 25, tagTipoRegistroModbus.FLOAT_INPUT_REGISTER))
+        Assert.Equal(1.25F, oValore)
+        ' A decimal point on a machine whose culture writes it as a point.
+        Dim oCultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+        Try
+            Assert.Equal(0, objCOM.EseguiScrittura(1, 40, "2.5", tagTipoRegistroModbus.FLOAT_HOLDING_REGISTER))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCultura
+        End Try
+        Assert.Equal(0, objCOM.EseguiRichiesta(oValore, 1, 40, tagTipoRegistroModbus.FLOAT_HOLDING_REGISTER))
+        Assert.Equal(2.5F, oValore)
         objCOM.Dispose()
     End Sub
 

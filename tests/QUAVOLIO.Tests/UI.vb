@@ -126,10 +126,10 @@ Public Module UI
         If m_oErroreDialogo IsNot Nothing Then Throw New Exception(m_oErroreDialogo.ToString(), m_oErroreDialogo)
     End Sub
 
-    ''' <summary>Gives frmAssegnaIP the Ethernet instrument's address.</summary>
-    Public Sub DaiIndirizzoIP(ByVal f As frmAssegnaIP)
+    ''' <summary>Gives frmAssegnaIP the Ethernet instrument's address, its first part in hex if bEsadecimale.</summary>
+    Public Sub DaiIndirizzoIP(ByVal f As frmAssegnaIP, Optional ByVal bEsadecimale As Boolean = False)
         Dim sParti() As String = IndirizzoIP.Split("."c)
-        f.txtIP1.Text = sParti(0)
+        f.txtIP1.Text = If(bEsadecimale, "0x" & CInt(sParti(0)).ToString("X"), sParti(0))
         f.txtIP2.Text = sParti(1)
         f.txtIP3.Text = sParti(2)
         f.txtIP4.Text = sParti(3)
