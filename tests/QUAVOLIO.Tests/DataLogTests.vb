@@ -112,6 +112,13 @@ Public Class DataLogTests
                        ScriviContatore(1234)
                        frm.cmdAvviaDL.PerformClick()
                        Attendi(Function() Righe().Count = 3 AndAlso Righe()(1) = sSeriale & "Contatore 1|1234|OK", 10)
+                       ' Restarted at once, the Ethernet instrument is still read by one thread alone.
+                       frm.cmdArrestaDL.PerformClick()
+                       frm.cmdAvviaDL.PerformClick()
+                       iTCP = Richieste(" TCP ").Count : dtTCP = Now
+                       Dim dtFine As DateTime = Now.AddSeconds(2)
+                       Attendi(Function() Now > dtFine)
+                       Assert.InRange((Richieste(" TCP ").Count - iTCP) / (Now - dtTCP).TotalSeconds, 1, 15)
                    Finally
                        Chiudi(frm)
                        ScriviContatore(0)
