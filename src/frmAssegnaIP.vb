@@ -62,10 +62,11 @@ Public Class frmAssegnaIP
             ' This runs only after TryParse accepted the four joined parts, and keeps the bytes it
             ' read, so a part such as "010" or "0x10" is stored as TryParse understood it. The
             ' caller reads these properties once the result is OK.
-            IPCifra1 = NewIP.GetAddressBytes()(0)
-            IPCifra2 = NewIP.GetAddressBytes()(1)
-            IPCifra3 = NewIP.GetAddressBytes()(2)
-            IPCifra4 = NewIP.GetAddressBytes()(3)
+            Dim btParti() As Byte = NewIP.GetAddressBytes()
+            IPCifra1 = btParti(0)
+            IPCifra2 = btParti(1)
+            IPCifra3 = btParti(2)
+            IPCifra4 = btParti(3)
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
             MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0101"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
