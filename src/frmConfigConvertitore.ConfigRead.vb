@@ -1,5 +1,4 @@
 Partial Public Class frmConfigConvertitore
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Fills the form from the instrument's holding registers. The listed instrument types use

@@ -1,5 +1,4 @@
 Partial Public Class frmConfigConvertitore
-    Inherits System.Windows.Forms.Form
 
     Private Function EseguiScritturaGenerale() As Boolean
         Dim bData As Byte = 0

@@ -1,5 +1,4 @@
 Partial Public Class frmConfigConvertitore
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Asks for confirmation, then clamps the entered values, writes them to the instrument over

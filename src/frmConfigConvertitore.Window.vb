@@ -3,8 +3,6 @@ Imports System.IO.Ports
 
 
 Partial Public Class frmConfigConvertitore
-    Inherits System.Windows.Forms.Form
-
 
 #Region " Window Management "
 

@@ -4,7 +4,6 @@ Imports System
 Imports System.Windows.Forms
 
 Partial Public Class frmConfigStrumento
-    Inherits System.Windows.Forms.Form
 
 #Region "Click_Events"
 

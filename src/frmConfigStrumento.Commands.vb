@@ -3,7 +3,6 @@ Imports System.Text
 
 
 Partial Public Class frmConfigStrumento
-    Inherits System.Windows.Forms.Form
 
     Private Sub cmdResetErrorCount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdResetErrorCount.Click
         ' A serial instrument has its port opened only for this operation and closed afterwards;

@@ -8,7 +8,6 @@ Imports System.Windows.Forms
 
 
 Partial Public Class frmConfigStrumento
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Fills the analog input type list for the connected unit. EI4R and EI8R units get g_sRTypes,

@@ -1,5 +1,4 @@
 Partial Public Class frmConfigStrumento
-    Inherits System.Windows.Forms.Form
 
 #Region "SetLanguage"
     ''' <summary>

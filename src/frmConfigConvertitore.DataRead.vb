@@ -1,7 +1,6 @@
 Imports XDMessaging
 
 Partial Public Class frmConfigConvertitore
-    Inherits System.Windows.Forms.Form
 
 #Region "Operazioni al caricamento della form"
 

@@ -1,5 +1,4 @@
 Partial Public Class frmConfigStrumento
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Polls the module for the values that fit InstrumentType and writes them to the form. The
