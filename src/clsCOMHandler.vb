@@ -72,15 +72,15 @@ Public Class clsCOMHandler
     ''' Returns 0 once all iExpectedBytes have arrived and -1 only on TimeoutException. Any other
     ''' exception reaches the caller's own handler. ReadTimeout sets how long each wait lasts.
     ''' </summary>
-    Private Function BlockingRead(ByVal iExpectedBytes As Short, ByVal m_btDestArray() As Byte) As Short
+    Private Function BlockingRead(ByVal iExpectedBytes As Short, ByVal btDestArray() As Byte) As Short
         Try
             ' Cleared first so bytes from an earlier reply cannot be taken as data for this one.
-            System.Array.Clear(m_btDestArray, 0, m_btDestArray.Length)
+            System.Array.Clear(btDestArray, 0, btDestArray.Length)
 
             ' Read returns what has arrived so far, so it is called until the whole reply is in.
             Dim iLetti As Integer = 0
             Do While iLetti < iExpectedBytes
-                iLetti += m_objCOMPort.Read(m_btDestArray, iLetti, iExpectedBytes - iLetti)
+                iLetti += m_objCOMPort.Read(btDestArray, iLetti, iExpectedBytes - iLetti)
             Loop
 
             Return 0
