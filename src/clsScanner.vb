@@ -54,11 +54,11 @@ Public Class clsScanner
 
     Private Sub DoCommunication()
         Dim iValue As Integer = 0
-        Dim sbDSPCode As Int16 = 0
-        Dim sbSlotCode As Int16 = 0
+        Dim iHWCode As Int16 = 0
+        Dim iFWCode As Int16 = 0
         Dim bStatus As Boolean
-        Dim mode As Object = Nothing
-        Dim modeString As String = Nothing
+        Dim oTag As Object = Nothing
+        Dim sTag As String = Nothing
 
         For Each b As Integer In m_lstScanBaud
             If Not m_bRunMyThread Then
@@ -99,8 +99,8 @@ Public Class clsScanner
 
                         ' Low byte is the hardware code and high byte the firmware code. For
                         ' example, &H1234 gives 34 and 12 (hex).
-                        sbDSPCode = iValue And &HFF
-                        sbSlotCode = (iValue And &HFF00) >> 8
+                        iHWCode = iValue And &HFF
+                        iFWCode = (iValue And &HFF00) >> 8
 
                         ' Reset for each address so a failed discrete read reports False, not the
                         ' previous value.
@@ -113,17 +113,17 @@ Public Class clsScanner
                             If iValue = 0 Then bStatus = False Else bStatus = True
                         End If
 
-                        If m_objCOMHandler.EseguiRichiestaMultipla(mode, a, 121, 8, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = 0 Then
-                            modeString = TagFromHex(mode)
+                        If m_objCOMHandler.EseguiRichiestaMultipla(oTag, a, 121, 8, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = 0 Then
+                            sTag = TagFromHex(oTag)
                         Else
-                            ' Empty on failure so the previous address's mode is not reused.
-                            modeString = ""
+                            ' Empty on failure so the previous address's tag is not reused.
+                            sTag = ""
                         End If
 
                         m_objParent.GrdStrumentiUpdate(a,
-                                                        modeString,
-                                                        HWCodeToString(sbDSPCode), FormatFWCode(sbSlotCode),
-                                                        b, p.ToString, bStatus, Nothing, Nothing, sbDSPCode)
+                                                        sTag,
+                                                        HWCodeToString(iHWCode), FormatFWCode(iFWCode),
+                                                        b, p.ToString, bStatus, Nothing, Nothing, iHWCode)
 
                     End If
 
