@@ -1,5 +1,4 @@
 Imports System.IO.Ports
-Imports QUAVOLIO.modGlobal
 
 ''' <summary>
 ''' Modbus RTU and discovery commands over one SerialPort. Every request method shares the same

@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 ''' <summary>
 ''' Pairs an on-screen icon with the coil and value still to be written.
 ''' </summary>
