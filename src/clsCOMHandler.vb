@@ -640,8 +640,8 @@ Public Class clsCOMHandler
 
     ' The most significant byte of the Data field contains the CRC high byte
     ' and the least significant byte contains the CRC low byte.
-    Private Function CRC16(ByRef btDataToWrite() As Byte, ByVal iAnswerLength As Short) As Integer
-        Dim iTemp As Integer
+    Private Function CRC16(ByRef btFrame() As Byte, ByVal iFrameLength As Short) As Integer
+        Dim iBit As Integer
         Dim lCRC As Long
         Dim iCount As Integer
 
@@ -650,14 +650,14 @@ Public Class clsCOMHandler
 
         ' Stops at length minus 3, so the last two bytes of the buffer, where the CRC goes, are
         ' excluded.
-        For iCount = 0 To iAnswerLength - 3
-            lCRC = lCRC Xor btDataToWrite(iCount)
+        For iCount = 0 To iFrameLength - 3
+            lCRC = lCRC Xor btFrame(iCount)
             lCRC = lCRC And &HFFFFL
 
-            iTemp = 0
+            iBit = 0
 
-            Do Until iTemp = 8
-                iTemp = iTemp + 1
+            Do Until iBit = 8
+                iBit = iBit + 1
                 If (lCRC And 1) <> 0 Then
                     lCRC = lCRC \ 2
                     lCRC = lCRC Xor &HA001L
@@ -672,12 +672,12 @@ Public Class clsCOMHandler
     End Function
 
     Function Check_CRC16(ByRef btDataToCheck() As Byte, ByVal iAnswerLength As Short) As Boolean
-        Dim iTemp As Integer
+        Dim iCalcCRC16 As Integer
 
-        iTemp = CRC16(btDataToCheck, iAnswerLength)
+        iCalcCRC16 = CRC16(btDataToCheck, iAnswerLength)
 
         ' iAnswerLength is the full frame length including its two CRC bytes.
-        If btDataToCheck(iAnswerLength - 2) = iTemp Mod 256 AndAlso btDataToCheck(iAnswerLength - 1) = iTemp \ 256 Then
+        If btDataToCheck(iAnswerLength - 2) = iCalcCRC16 Mod 256 AndAlso btDataToCheck(iAnswerLength - 1) = iCalcCRC16 \ 256 Then
             Check_CRC16 = True
         Else
             Check_CRC16 = False
