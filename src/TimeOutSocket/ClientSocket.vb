@@ -3,30 +3,30 @@ Imports System.Threading
 Namespace TimeOutSocket
 Class ClientSocket
 
-    Private IsConnectionSuccessful As Boolean = False
-    Private socketexception As Exception
-    Private TimeoutObject As New ManualResetEvent(False)
+    Private m_bConnectionSuccessful As Boolean = False
+    Private m_objConnectException As Exception
+    Private m_objTimeoutEvent As New ManualResetEvent(False)
     Private m_objTCPClient As New System.Net.Sockets.TcpClient
 
     Public Function Connect(ByVal sIP As String, ByVal iPort As UInt16, ByVal timeoutMSec As Integer) As System.Net.Sockets.Socket
         ' The earlier client is closed and replaced before the event is reset, so a late callback
         ' of its attempt can no longer touch this one.
-        SyncLock TimeoutObject
+        SyncLock m_objTimeoutEvent
             m_objTCPClient.Close()
             m_objTCPClient = New System.Net.Sockets.TcpClient()
-            TimeoutObject.Reset()
-            socketexception = Nothing
+            m_objTimeoutEvent.Reset()
+            m_objConnectException = Nothing
         End SyncLock
 
         m_objTCPClient.BeginConnect(sIP, iPort, New AsyncCallback(AddressOf CallBackMethod), m_objTCPClient)
         ' WaitOne returns False only if the callback has not signalled within timeoutMSec. The
         ' callback signals on failure as well as success, so True does not mean connected.
-        If TimeoutObject.WaitOne(timeoutMSec, True) Then
-            If IsConnectionSuccessful Then
+        If m_objTimeoutEvent.WaitOne(timeoutMSec, True) Then
+            If m_bConnectionSuccessful Then
                 Return m_objTCPClient.Client
             Else
                 ' A refused or failed connect returns Nothing instead of throwing. The cause is
-                ' kept in socketexception.
+                ' kept in m_objConnectException.
                 Return Nothing
             End If
         Else
@@ -39,22 +39,22 @@ Class ClientSocket
 
     Private Sub CallBackMethod(ByVal asyncresult As IAsyncResult)
         ' Only the callback of the current attempt sets the flag and the event.
-        SyncLock TimeoutObject
+        SyncLock m_objTimeoutEvent
             If asyncresult.AsyncState IsNot m_objTCPClient Then Return
             Try
-                IsConnectionSuccessful = False
-                Dim tcpclient As System.Net.Sockets.TcpClient = asyncresult.AsyncState
-                If tcpclient.Client IsNot Nothing Then
-                    tcpclient.EndConnect(asyncresult)
-                    IsConnectionSuccessful = True
+                m_bConnectionSuccessful = False
+                Dim objTCPClient As System.Net.Sockets.TcpClient = asyncresult.AsyncState
+                If objTCPClient.Client IsNot Nothing Then
+                    objTCPClient.EndConnect(asyncresult)
+                    m_bConnectionSuccessful = True
                 End If
 
             Catch ex As Exception
-                IsConnectionSuccessful = False
-                socketexception = ex
+                m_bConnectionSuccessful = False
+                m_objConnectException = ex
             Finally
                 ' Signalled in Finally so Connect is released whatever EndConnect does.
-                TimeoutObject.Set()
+                m_objTimeoutEvent.Set()
             End Try
         End SyncLock
     End Sub
