@@ -823,8 +823,6 @@ Public Module modGlobal
         Return If(iRet = 0, 0, -1)
     End Function
 
-    'devo avere elenco seriali
-
     Public g_lstInstrumentModbus As New List(Of clsModbusInstrument)
 
 End Module
