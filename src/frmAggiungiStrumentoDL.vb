@@ -16,7 +16,7 @@ Public Class frmAggiungiStrumentoDL
     End Property
 
 
-    Private Sub frmAssegnaIP_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAggiungiStrumentoDL_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         m_oEnumArray = [Enum].GetValues(GetType(modGlobal.tagHWCODE_EpikInstrument))
 
@@ -28,8 +28,8 @@ Public Class frmAggiungiStrumentoDL
         cmdAnnulla.Text = My.Resources.ResourceManager.GetString(modGlobal.g_sLanguage & "0185")
 
         ' Each value is converted to Short, so the enum's values must fit in Short.
-        For Each oTipo As Short In m_oEnumArray
-            cmbTipoStrumento.Items.Add(modGlobal.HWCodeToString(CType(oTipo, modGlobal.tagHWCODE_EpikInstrument)))
+        For Each iTipo As Short In m_oEnumArray
+            cmbTipoStrumento.Items.Add(modGlobal.HWCodeToString(CType(iTipo, modGlobal.tagHWCODE_EpikInstrument)))
         Next
 
         ' Throws if the enum has no values.
