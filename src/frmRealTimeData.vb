@@ -1,6 +1,6 @@
 Public Class frmRealTimeData
 
-    Private Delegate Sub delegGrdStrumentiUpdate(ByRef objRiga As Object, ByVal iEnumerator As UInt16)
+    Private Delegate Sub delegGrdStrumentiUpdate(ByRef objRiga As Object, ByVal iIndiceRiga As UInt16)
 
     Private m_objSync As New Object()
 
@@ -13,7 +13,7 @@ Public Class frmRealTimeData
         End If
     End Sub
 
-    Private Sub frmDatiDatalog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRealTimeData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '
         ' Inserisco multi language ...
         '
@@ -23,39 +23,35 @@ Public Class frmRealTimeData
 
     ''' <summary>
     ''' May be called from any thread. objRiga must be an Object() in grid column order, and
-    ''' iEnumerator is the row index. A new row is appended, so new instruments are expected to
-    ''' arrive with iEnumerator equal to the current row count.
+    ''' iIndiceRiga is the row index. A new row is appended, so new instruments are expected to
+    ''' arrive with iIndiceRiga equal to the current row count.
     ''' </summary>
-    Public Sub GrdStrumentiUpdate(ByRef objRiga As Object, ByVal iEnumerator As UInt16)
-        '
-        ' Aggiorno la stringa di stato
-        '
-
+    Public Sub GrdStrumentiUpdate(ByRef objRiga As Object, ByVal iIndiceRiga As UInt16)
         If objRiga IsNot Nothing Then
             If grdStrumData.InvokeRequired Then
                 Dim d As New delegGrdStrumentiUpdate(AddressOf GrdStrumentiUpdate)
                 ' Invoke blocks the caller until the UI thread has applied the row.
-                grdStrumData.Invoke(d, New Object() {objRiga, iEnumerator})
+                grdStrumData.Invoke(d, New Object() {objRiga, iIndiceRiga})
             Else
 
                 Dim arrObjRiga As Object() = DirectCast(objRiga, Object())
                 SyncLock m_objSync
-                    If grdStrumData.Rows.Count <= iEnumerator Then
+                    If grdStrumData.Rows.Count <= iIndiceRiga Then
                         grdStrumData.Rows.Add(arrObjRiga)
                         ' New rows start with graphing off: 0 matches the column's default cross
                         ' image.
-                        Me.grdStrumData(colHiddenTickOrCross.Index, iEnumerator).Value = 0
+                        Me.grdStrumData(colHiddenTickOrCross.Index, iIndiceRiga).Value = 0
                     Else
-                        grdStrumData.Rows(iEnumerator).SetValues(arrObjRiga)
+                        grdStrumData.Rows(iIndiceRiga).SetValues(arrObjRiga)
                     End If
                 End SyncLock
 
                 ' Only the exact string "OK" paints green. Anything else, including a different
                 ' case, paints red.
                 If objRiga(colStatus.Index) = "OK" Then
-                    Me.grdStrumData(colStatus.Index, iEnumerator).Style.BackColor = Color.LightGreen
+                    Me.grdStrumData(colStatus.Index, iIndiceRiga).Style.BackColor = Color.LightGreen
                 Else
-                    Me.grdStrumData(colStatus.Index, iEnumerator).Style.BackColor = Color.Red
+                    Me.grdStrumData(colStatus.Index, iIndiceRiga).Style.BackColor = Color.Red
                 End If
             End If
         End If
