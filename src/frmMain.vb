@@ -142,15 +142,15 @@ Public Class frmMain
     End Sub
 
     Public Sub GrdStrumentiUpdate(ByVal iIndirizzo As Int16, ByVal sTag As String, ByVal sModello As String, ByVal sFirmware As String,
-                                  ByVal iBaud As Object, ByVal sParita As String, ByVal bStato As Boolean,
+                                  ByVal oBaud As Object, ByVal sParita As String, ByVal bStato As Boolean,
                                   ByVal sIndirizzoIP As String, ByVal sPorta As String, ByVal iHWCode As Int16)
         If InvokeRequired Then
             Invoke(New Action(Of Int16, String, String, String, Object, String, Boolean, String, String, Int16)(AddressOf GrdStrumentiUpdate),
-                   iIndirizzo, sTag, sModello, sFirmware, iBaud, sParita, bStato, sIndirizzoIP, sPorta, iHWCode)
+                   iIndirizzo, sTag, sModello, sFirmware, oBaud, sParita, bStato, sIndirizzoIP, sPorta, iHWCode)
             Exit Sub
         End If
         If sPorta Is Nothing Then sPorta = m_objScanner.AssociatedCOM
-        Dim oValori() As Object = {iIndirizzo, sTag, sModello, sFirmware, iBaud, sParita, bStato, sIndirizzoIP, sPorta, iHWCode}
+        Dim oValori() As Object = {iIndirizzo, sTag, sModello, sFirmware, oBaud, sParita, bStato, sIndirizzoIP, sPorta, iHWCode}
 
         ' An Ethernet instrument keeps one row for its address.
         For Each oRiga As DataGridViewRow In grdStrumenti.Rows
