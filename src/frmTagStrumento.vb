@@ -58,15 +58,15 @@ Public Class frmTagStrumento
     End Sub
 
     Private Sub txtTag_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTag.TextChanged
-        Dim bFlag As Boolean = True
+        Dim bSoloSpazi As Boolean = True
 
         ' Characters past 16 are allowed only if all are spaces. ConvertTagTo16Bytes cuts them off
         ' anyway.
         If txtTag.TextLength > 16 Then
             For i As Integer = 17 To txtTag.TextLength
-                If txtTag.Text(i - 1) <> " " Then bFlag = False
+                If txtTag.Text(i - 1) <> " " Then bSoloSpazi = False
             Next
-            cmdAssegnaTag.Enabled = bFlag
+            cmdAssegnaTag.Enabled = bSoloSpazi
         Else
             cmdAssegnaTag.Enabled = True
         End If
