@@ -33,9 +33,9 @@ Public Class clsModbusInstrument
     End Property
 
 
-    Public Sub AddChannel(ByVal iIDIndirizz As Byte, ByVal iIndirizzo As Byte, ByVal sDescr As String)
+    Public Sub AddChannel(ByVal btTipoRegistro As Byte, ByVal btNumRegistro As Byte, ByVal sDescr As String)
         ' The register number arrives as a Byte, so this path only reaches registers 0 to 255.
-        m_lstChannelsToDisplay.Add(New clsModbusChannel(CType(iIDIndirizz, modGlobal.tagTipoRegistroModbus), iIndirizzo, sDescr))
+        m_lstChannelsToDisplay.Add(New clsModbusChannel(CType(btTipoRegistro, modGlobal.tagTipoRegistroModbus), btNumRegistro, sDescr))
     End Sub
 
     Public Sub CloneChannels(ByRef oSourceInstrument As clsModbusInstrument)

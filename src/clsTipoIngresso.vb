@@ -28,8 +28,8 @@ Public Class clsTipoIngresso
                    ByVal iCodiceScrittura As Short,
                    Optional ByVal dISDefault As Single = 0,
                    Optional ByVal dFSDefault As Single = 0,
-                   Optional ByVal btMI As Byte = 0,
-                   Optional ByVal btGO2 As Byte = 0)
+                   Optional ByVal btIngressoDaLeggere As Byte = 0,
+                   Optional ByVal btGiuntoO2Fili As Byte = 0)
 
         TipoStrumento = oTipoStrumento
         NomeIngresso = sNomeIngresso
@@ -39,8 +39,8 @@ Public Class clsTipoIngresso
         InizioScalaDEFAULT = dISDefault
         FondoScalaDEFAULT = dFSDefault
 
-        IngressoDaLeggere = btMI
-        GiuntoO2Fili = btGO2
+        IngressoDaLeggere = btIngressoDaLeggere
+        GiuntoO2Fili = btGiuntoO2Fili
 
     End Sub
 

@@ -30,7 +30,7 @@ Partial Class frmRealTimeData
         Me.colValore = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colStatus = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colGrafica = New System.Windows.Forms.DataGridViewImageColumn
-        Me.colToggleGrafication = New System.Windows.Forms.DataGridViewButtonColumn
+        Me.colToggleGrafica = New System.Windows.Forms.DataGridViewButtonColumn
         Me.colHiddenTickOrCross = New System.Windows.Forms.DataGridViewTextBoxColumn
         CType(Me.grdStrumData, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -43,7 +43,7 @@ Partial Class frmRealTimeData
         Me.grdStrumData.AllowUserToResizeRows = False
         Me.grdStrumData.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdStrumData.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.grdStrumData.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colStrumento, Me.colSerialeIP, Me.colCanale, Me.colValore, Me.colStatus, Me.colGrafica, Me.colToggleGrafication, Me.colHiddenTickOrCross})
+        Me.grdStrumData.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colStrumento, Me.colSerialeIP, Me.colCanale, Me.colValore, Me.colStatus, Me.colGrafica, Me.colToggleGrafica, Me.colHiddenTickOrCross})
         Me.grdStrumData.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnKeystroke
         Me.grdStrumData.Location = New System.Drawing.Point(12, 12)
         Me.grdStrumData.MultiSelect = False
@@ -112,13 +112,13 @@ Partial Class frmRealTimeData
         Me.colGrafica.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.colGrafica.Width = 50
         '
-        'colToggleGrafication
+        'colToggleGrafica
         '
-        Me.colToggleGrafication.Frozen = True
-        Me.colToggleGrafication.HeaderText = "Gestisci"
-        Me.colToggleGrafication.Name = "colToggleGrafication"
-        Me.colToggleGrafication.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.colToggleGrafication.Width = 60
+        Me.colToggleGrafica.Frozen = True
+        Me.colToggleGrafica.HeaderText = "Gestisci"
+        Me.colToggleGrafica.Name = "colToggleGrafica"
+        Me.colToggleGrafica.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.colToggleGrafica.Width = 60
         '
         'colHiddenTickOrCross
         '
@@ -153,6 +153,6 @@ Partial Class frmRealTimeData
     Friend WithEvents colValore As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colStatus As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colGrafica As System.Windows.Forms.DataGridViewImageColumn
-    Friend WithEvents colToggleGrafication As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents colToggleGrafica As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents colHiddenTickOrCross As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

@@ -59,7 +59,7 @@ Public Class frmRealTimeData
     End Sub
 
     Private Sub grdStrumData_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdStrumData.CellClick
-        If (e.ColumnIndex = colToggleGrafication.Index) AndAlso e.RowIndex >= 0 Then
+        If (e.ColumnIndex = colToggleGrafica.Index) AndAlso e.RowIndex >= 0 Then
             ' The hidden column holds the toggle state, so 0 switches to tick and 1, and 1
             ' switches to cross and 0.
             If (Me.grdStrumData(colHiddenTickOrCross.Index, e.RowIndex).Value = 0) Then
