@@ -149,7 +149,7 @@ Partial Public Class frmConfigConvertitore
         tabConfigIngressi.TabPages(1).Enabled = False
     End Sub
 
-    Private Sub frmMain_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub frmConfigConvertitore_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         ' Errors are ignored so Dispose is still attempted when ClosePort fails, and nothing is
         ' raised during disposal.
         On Error Resume Next
