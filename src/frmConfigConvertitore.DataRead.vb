@@ -1,5 +1,3 @@
-Imports XDMessaging
-
 Partial Public Class frmConfigConvertitore
 
 #Region "Operazioni al caricamento della form"

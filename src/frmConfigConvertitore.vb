@@ -1,6 +1,3 @@
-Imports System.Windows.Forms.DialogResult
-Imports System.Threading
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmConfigConvertitore
     Inherits System.Windows.Forms.Form
