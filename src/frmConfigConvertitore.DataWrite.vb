@@ -7,10 +7,10 @@ Partial Public Class frmConfigConvertitore
     ''' </summary>
     Private Sub cmdDoWrite_Click(sender As System.Object, e As System.EventArgs) Handles cmdDoWrite.Click
         Dim res_write As Boolean
-        Dim s1 As Byte
-        Dim s2 As Byte
-        Dim s3 As Byte
-        Dim s5 As Integer
+        Dim btCodiceIngresso As Byte
+        Dim btTipoSoglia As Byte
+        Dim btOpzioniUscite As Byte
+        Dim iIsteresi As Integer
         If MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage + "0027"), MsgBoxStyle.OkCancel, My.Resources.ResourceManager.GetString(g_sLanguage + "0028")) = MsgBoxResult.Ok Then
             res_write = True
             ' The input groups stay disabled for the whole write so the values cannot change while
@@ -20,17 +20,17 @@ Partial Public Class frmConfigConvertitore
             grpUscite.Enabled = False
             grpCanMatematico.Enabled = False
             ' Hysteresis is clamped to 0..50, so an entry of 75 is written as 50.
-            s5 = EmaCInt(txtIsteresi.Text)
-            If s5 < 0 Then s5 = 0
-            If s5 > 50 Then s5 = 50
+            iIsteresi = EmaCInt(txtIsteresi.Text)
+            If iIsteresi < 0 Then iIsteresi = 0
+            If iIsteresi > 50 Then iIsteresi = 50
             ' Single() throws if no entry, or more than one, matches both the selected input name
             ' and the instrument type. The dictionary must hold exactly one row per pair.
-            s1 = (From kp As KeyValuePair(Of UInt16, clsTipoIngresso) In g_dictTipoIngressoConvertitore _
+            btCodiceIngresso = (From kp As KeyValuePair(Of UInt16, clsTipoIngresso) In g_dictTipoIngressoConvertitore _
                   Where kp.Value.NomeIngresso = cmbIngressoSelezionato1.Text And kp.Value.TipoStrumento = InstrumentType _
                   Select kp.Value.CodiceScrittura).Single()
 
-            ' None of the listed types writes the alarm type in any branch below. For them s2
-            ' stays 0 and the alarm combo is not looked up.
+            ' None of the listed types writes the alarm type in any branch below. For them
+            ' btTipoSoglia stays 0 and the alarm combo is not looked up.
             If InstrumentType <> tagHWCODE_EpikInstrument.HWCODE_EKA_SLIM And _
                         InstrumentType <> tagHWCODE_EpikInstrument.HWCODE_EKR_SLIM And _
                         InstrumentType <> tagHWCODE_EpikInstrument.HWCODE_EK1NR_SLIM And _
@@ -44,11 +44,11 @@ Partial Public Class frmConfigConvertitore
                         InstrumentType <> tagHWCODE_EpikInstrument.HWCODE_EKD_T Then
                 ' The alarm type code is the dictionary key whose text equals the combo text. It
                 ' throws if the combo text matches no entry.
-                s2 = (From kp As KeyValuePair(Of UInt16, String) In g_dictTipoAllarmeRelayConvertitore _
+                btTipoSoglia = (From kp As KeyValuePair(Of UInt16, String) In g_dictTipoAllarmeRelayConvertitore _
                       Where kp.Value = cmbTipoSoglia.Text _
                       Select kp.Key).Single()
             Else
-                s2 = 0
+                btTipoSoglia = 0
             End If
 
             ' Each field is rewritten with its EmaCInt result. The CInt checks below and the
@@ -150,12 +150,12 @@ Partial Public Class frmConfigConvertitore
                     ' always 15 and each combo index of 0 or 1 sets bit 4, 5, 6 or 7. For example,
                     ' indices 1,0,1,0 give 15+16+64 = 95, and all four set give 255, the byte
                     ' maximum.
-                    s3 = 15 + cmbOutputInversCurr1.SelectedIndex * 16 + cmbOutputInversTens1.SelectedIndex * 32 + cmbOutputInversCurr2.SelectedIndex * 64 + cmbOutputInversTens2.SelectedIndex * 128
+                    btOpzioniUscite = 15 + cmbOutputInversCurr1.SelectedIndex * 16 + cmbOutputInversTens1.SelectedIndex * 32 + cmbOutputInversCurr2.SelectedIndex * 64 + cmbOutputInversTens2.SelectedIndex * 128
                     ' A -1 result marks the write as failed. Every later write in this branch is
                     ' guarded by res_write, so the first failure stops the rest.
-                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 2, CInt(s1), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 2, CInt(btCodiceIngresso), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     If res_write Then
-                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 16, s3, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 16, btOpzioniUscite, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then
                         ' In this branch the scales go to signed integer registers as text. The
@@ -166,13 +166,13 @@ Partial Public Class frmConfigConvertitore
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 6, txtFondoScala1.Text, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then
-                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 24, s2, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 24, btTipoSoglia, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 12, txtSoglia.Text, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then
-                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 23, s5, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 23, iIsteresi, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 21, txtTattacco.Text, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
@@ -214,7 +214,7 @@ Partial Public Class frmConfigConvertitore
                 Case tagHWCODE_EpikInstrument.HWCODE_EKR_SLIM, tagHWCODE_EpikInstrument.HWCODE_EKA_SLIM, tagHWCODE_EpikInstrument.HWCODE_EKD_R, tagHWCODE_EpikInstrument.HWCODE_EKD_T, tagHWCODE_EpikInstrument.HWCODE_EKT_SLIM, tagHWCODE_EpikInstrument.HWCODE_EKD_A _
                     , tagHWCODE_EpikInstrument.HWCODE_EK1NR_SLIM, tagHWCODE_EpikInstrument.HWCODE_EK1NR_LP_SLIM
 
-                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 2, CInt(s1), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 2, CInt(btCodiceIngresso), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     If res_write Then
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 5, txtInizioScala1.Text, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
@@ -280,7 +280,7 @@ Partial Public Class frmConfigConvertitore
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 16, cmbOutputInversCurr2.SelectedIndex + 1, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
 
-                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 2, CInt(s1), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 2, CInt(btCodiceIngresso), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
 
                     If res_write Then
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 5, txtInizioScala1.Text, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER) = -1 Then res_write = False
@@ -289,14 +289,14 @@ Partial Public Class frmConfigConvertitore
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 6, txtFondoScala1.Text, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
 
-                    ' s1 is reused for the second input's code. The first input's code was already
-                    ' sent above.
-                    s1 = (From kp As KeyValuePair(Of UInt16, clsTipoIngresso) In g_dictTipoIngressoConvertitore _
+                    ' btCodiceIngresso is reused for the second input's code. The first input's code
+                    ' was already sent above.
+                    btCodiceIngresso = (From kp As KeyValuePair(Of UInt16, clsTipoIngresso) In g_dictTipoIngressoConvertitore _
                           Where kp.Value.NomeIngresso = cmbIngressoSelezionato2.Text And kp.Value.TipoStrumento = InstrumentType _
                           Select kp.Value.CodiceScrittura).Single()
                     ' The second input type goes to register 1 and its scale to registers 3 and 4,
                     ' while the first input uses 2, 5 and 6.
-                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 1, CInt(s1), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 1, CInt(btCodiceIngresso), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
 
                     If res_write Then
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 3, txtInizioScala2.Text, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER) = -1 Then res_write = False
@@ -349,11 +349,11 @@ Partial Public Class frmConfigConvertitore
                 ' at 5 and 7, the alarm type at 17, the threshold at 15, hysteresis at 14, and the
                 ' delays at 12 and 13.
                 Case Else
-                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 3, CInt(s1), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                    If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 3, CInt(btCodiceIngresso), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
 
                     If res_write Then
-                        s3 = 15 + cmbOutputInversCurr1.SelectedIndex * 16 + cmbOutputInversTens1.SelectedIndex * 32
-                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 18, s3, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                        btOpzioniUscite = 15 + cmbOutputInversCurr1.SelectedIndex * 16 + cmbOutputInversTens1.SelectedIndex * 32
+                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 18, btOpzioniUscite, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 5, txtInizioScala1.Text, tagTipoRegistroModbus.FLOAT_HOLDING_REGISTER) = -1 Then res_write = False
@@ -364,14 +364,14 @@ Partial Public Class frmConfigConvertitore
                     End If
 
                     If res_write Then
-                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 17, s2, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 17, btTipoSoglia, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
 
                     If res_write Then
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 15, txtSoglia.Text, tagTipoRegistroModbus.FLOAT_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then
-                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 14, s5, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
+                        If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 14, iIsteresi, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
                     End If
                     If res_write Then
                         If EseguiScritturaUniversale(m_objCOMPort, InstrumentNumber, 12, txtTattacco.Text, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) = -1 Then res_write = False
