@@ -156,14 +156,14 @@ Partial Public Class frmConfigConvertitore
                 ' output, shared by its current and voltage combos. So 1 selects index 0 and 2
                 ' selects index 1. A value of 0 gives -1, which leaves the combo with no
                 ' selection.
-                cmbOutputInversCurr1.SelectedIndex = CInt(valueread - 1)
-                cmbOutputInversTens1.SelectedIndex = CInt(valueread - 1)
+                cmbOutputInversCurr1.SelectedIndex = valueread - 1
+                cmbOutputInversTens1.SelectedIndex = valueread - 1
 
                 'LETTURA FLAG INVERSIONI USCITA 2
                 eRet = EseguiRichiestaUniversale(m_objCOMPort, InstrumentNumber, valueread, 16, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
                 If eRet Then Return False
-                cmbOutputInversCurr2.SelectedIndex = CInt(valueread - 1)
-                cmbOutputInversTens2.SelectedIndex = CInt(valueread - 1)
+                cmbOutputInversCurr2.SelectedIndex = valueread - 1
+                cmbOutputInversTens2.SelectedIndex = valueread - 1
             Else
                 'LETTURA FLAG INVERSIONI USCITA VECCHIO FORMAT 
                 eRet = EseguiRichiestaUniversale(m_objCOMPort, InstrumentNumber, valueread, 16, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
@@ -172,10 +172,10 @@ Partial Public Class frmConfigConvertitore
                 ' output 2, bit 6 is current output 2, bit 5 is voltage output 1 and bit 4 is
                 ' current output 1. Each bit becomes index 0 or 1. For example, 48 (binary 110000)
                 ' selects index 1 for voltage 1 and current 1, and index 0 for both outputs 2.
-                cmbOutputInversTens2.SelectedIndex = CInt((valueread And &B10000000) >> 7)
-                cmbOutputInversCurr2.SelectedIndex = CInt((valueread And &B1000000) >> 6)
-                cmbOutputInversTens1.SelectedIndex = CInt((valueread And &B100000) >> 5)
-                cmbOutputInversCurr1.SelectedIndex = CInt((valueread And &B10000) >> 4)
+                cmbOutputInversTens2.SelectedIndex = (valueread And &B10000000) >> 7
+                cmbOutputInversCurr2.SelectedIndex = (valueread And &B1000000) >> 6
+                cmbOutputInversTens1.SelectedIndex = (valueread And &B100000) >> 5
+                cmbOutputInversCurr1.SelectedIndex = (valueread And &B10000) >> 4
             End If
 
             'LETTURA VALORE USCITA IN CORRENTE INGRESSO 1 IN INIZIO SCALA
@@ -290,10 +290,10 @@ Partial Public Class frmConfigConvertitore
             ' The raw value is reduced by 15 before bits 4 (current) and 5 (voltage) are tested.
             ' For example, 63 becomes 48, which sets both to index 1, and 31 becomes 16, which
             ' sets only current to index 1.
-            cmbOutputInversCurr1.SelectedIndex = (CInt(valueread - 15) And &B10000) >> 4
+            cmbOutputInversCurr1.SelectedIndex = ((valueread - 15) And &B10000) >> 4
             ' Only output 1 is filled in this branch. The input 2, math, wire-break and output 2
             ' fields are never touched here.
-            cmbOutputInversTens1.SelectedIndex = (CInt(valueread - 15) And &B100000) >> 5
+            cmbOutputInversTens1.SelectedIndex = ((valueread - 15) And &B100000) >> 5
 
             'LETTURA VALORE USCITA IN CORRENTE INGRESSO 1 IN INIZIO SCALA
             eRet = EseguiRichiestaUniversale(m_objCOMPort, InstrumentNumber, valueread, 9, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
