@@ -7,13 +7,13 @@ Partial Public Class frmConfigConvertitore
         ' when two-wire measurement is checked. Any other value writes 0.
         If Me.InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK2U OrElse Me.InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK2U_NDP OrElse Me.InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK1U_LP OrElse Me.InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK1U_LP_NDP OrElse Me.InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK2U_AC OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EK2U_AC_NDP Then
             Dim objTipoIngresso As clsTipoIngresso = Dict_FetchInputByName(Me.InstrumentType, Me.cmbIngressoSelezionato1.Text)
-            If objTipoIngresso.GiuntoO2Fili = 1 Then
+            If objTipoIngresso.GiuntoO2Fili = tagGiuntoFreddo.COMPENSAZIONE_GIUNTO Then
                 bData = 0 'setta giunto internamente
                 If Me.chkCompensGiuntoFreddo1.Checked Then
                     bData = 1
                 End If
             End If
-            If objTipoIngresso.GiuntoO2Fili = 2 Then 'resistenza
+            If objTipoIngresso.GiuntoO2Fili = tagGiuntoFreddo.RESISTENZA_2_FILI Then 'resistenza
                 bData = 1
                 If Me.chkMisuraRes2fili1.Checked Then
                     bData = 0
