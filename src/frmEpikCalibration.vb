@@ -7,13 +7,13 @@ Public Class frmEpikCalibration
     Private m_objCOMPort As clsCOMHandler
 
     Private m_btReg_IVGainOffset(7) As Byte
-    Private m_btIVGainOffset As Byte
+    Private m_btNumIVGainOffset As Byte
     Private m_btRegCJC_2W As Byte
     Private m_btRegCalibControl As Byte
     Private m_btAnalogTempFreq(11) As Byte
     Private m_btNumAnalogTempFreq As Byte
     Private m_btReg_AnalogGainOffset(7) As Byte
-    Private m_btAnalogGainOffset As Byte
+    Private m_btNumAnalogGainOffset As Byte
 
     Private _InstrumentNumber As Int16
     Private _InstrumentType As tagHWCODE_EpikInstrument
@@ -135,7 +135,7 @@ Public Class frmEpikCalibration
                 Next
 
                 m_btReg_IVGainOffset = New Byte() {25, 26, 27, 28, 29, 30, 31, 32}
-                m_btIVGainOffset = 8
+                m_btNumIVGainOffset = 8
                 m_btRegCJC_2W = 11
                 m_btRegCalibControl = 10
                 ' DoReadAction uses index 1 for analog 1, index 2 for analog 2, index 3 for
@@ -143,7 +143,7 @@ Public Class frmEpikCalibration
                 m_btAnalogTempFreq = New Byte() {3, 5, 7, 16, 0, 0, 0, 0, 0, 0, 0, 0}
                 m_btNumAnalogTempFreq = 3
                 m_btReg_AnalogGainOffset = New Byte() {11, 12, 13, 14, 19, 20, 21, 22}
-                m_btAnalogGainOffset = 4
+                m_btNumAnalogGainOffset = 4
 
                 ' This list of slim models must stay the same as the one checked in
                 ' frmEpikCalibration_Load.
@@ -152,7 +152,7 @@ Public Class frmEpikCalibration
                     ' indices 0 to 3 and 8 for the offset buttons, 4 to 7 and 9 for the gain
                     ' buttons.
                     m_btReg_AnalogGainOffset = New Byte() {11, 12, 13, 14, 19, 20, 21, 22, 23, 24}
-                    m_btAnalogGainOffset = 5
+                    m_btNumAnalogGainOffset = 5
                 End If
 
         End Select
@@ -406,9 +406,9 @@ Public Class frmEpikCalibration
 
         ' This relies on m_btReg_IVGainOffset alternating offset and gain: even indices are read
         ' as signed and odd ones as unsigned. The Select below and DoWriteAction use the same
-        ' index-to-textbox order. Until Setup runs m_btIVGainOffset is 0, so the loop reads
+        ' index-to-textbox order. Until Setup runs m_btNumIVGainOffset is 0, so the loop reads
         ' nothing.
-        For i As Int32 = 0 To m_btIVGainOffset - 1
+        For i As Int32 = 0 To m_btNumIVGainOffset - 1
 
             Dim myTag As tagTipoRegistroModbus
             If (i Mod 2 = 0) Then
