@@ -126,10 +126,10 @@ Public Class frmEpikCalibration
             tagHWCODE_EpikInstrument.HWCODE_EK1NR_SLIM, _
             tagHWCODE_EpikInstrument.HWCODE_EK1NR_LP_SLIM
 
-                ' Only inputs with IngressoDaLeggere 1 or 2 are offered. Items are appended, so
-                ' calling Setup twice lists each one twice.
+                ' Only inputs with IngressoDaLeggere RIC_LINEARIZED_VALUE or None are offered.
+                ' Items are appended, so calling Setup twice lists each one twice.
                 For Each objTipoIng As clsTipoIngresso In Dict_FetchInputs(Me.InstrumentType)
-                    If objTipoIng.IngressoDaLeggere = 1 Or objTipoIng.IngressoDaLeggere = 2 Then
+                    If objTipoIng.IngressoDaLeggere = tagHWCODE_IN8.RIC_LINEARIZED_VALUE Or objTipoIng.IngressoDaLeggere = tagHWCODE_IN8.None Then
                         cmbInputType.Items.Add(objTipoIng.NomeIngresso)
                     End If
                 Next
