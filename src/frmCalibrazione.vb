@@ -157,27 +157,27 @@ Public Class frmCalibrazione
 
     Private Sub cmdLeggi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLeggi.Click
 
-        Dim sRetLetture As Double = 0
+        Dim dRetLettura As Double = 0
         Dim iRetVal As Int16
 
         ' Reading stops at the first nonzero result. Boxes filled before that show new values, and
         ' the later boxes keep whatever they showed before.
         For iCount = 0 To m_iRegistriLetturaValidi - 1
 
-            iRetVal = m_objCOMPort.EseguiRichiesta(sRetLetture, InstrumentNumber, m_btRegistriLetture(iCount), tagTipoRegistroModbus.FLOAT_INPUT_REGISTER)
+            iRetVal = m_objCOMPort.EseguiRichiesta(dRetLettura, InstrumentNumber, m_btRegistriLetture(iCount), tagTipoRegistroModbus.FLOAT_INPUT_REGISTER)
 
             If iRetVal = 0 Then
                 Select Case iCount
                     Case 0
                         ' The value is shown with three decimals, for example 12.3456 becomes
                         ' "12.346". The decimal separator follows the current culture.
-                        txtAnalogFloatRead1.Text = Format(sRetLetture, "0.000")
+                        txtAnalogFloatRead1.Text = Format(dRetLettura, "0.000")
                     Case 1
-                        txtAnalogFloatRead2.Text = Format(sRetLetture, "0.000")
+                        txtAnalogFloatRead2.Text = Format(dRetLettura, "0.000")
                     Case 2
-                        txtAnalogFloatRead3.Text = Format(sRetLetture, "0.000")
+                        txtAnalogFloatRead3.Text = Format(dRetLettura, "0.000")
                     Case 3
-                        txtAnalogFloatRead4.Text = Format(sRetLetture, "0.000")
+                        txtAnalogFloatRead4.Text = Format(dRetLettura, "0.000")
                 End Select
             Else
                 MsgBox("Timeout", MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
