@@ -54,7 +54,7 @@ Public Class DataLogTests
     ''' <summary>Clicks the graph toggle of a real-time row as the user does.</summary>
     Private Shared Sub Grafica(ByVal iRiga As Integer)
         Dim frt As frmRealTimeData = DatiRT()
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frt.grdStrumData, {New DataGridViewCellEventArgs(frt.colToggleGrafication.Index, iRiga)})
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frt.grdStrumData, {New DataGridViewCellEventArgs(frt.colToggleGrafica.Index, iRiga)})
     End Sub
 
     ''' <summary>Closing the main window stops supervision; the workers end after their pass.</summary>
