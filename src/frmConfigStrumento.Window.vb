@@ -119,7 +119,7 @@ Partial Public Class frmConfigStrumento
     ''' AddHandler below, so control changes they make do not reach the handlers attached here. The
     ''' connection object exists before either read runs.
     ''' </summary>
-    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConfigStrumento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetLanguage()
 
         DefaultGUI()
@@ -294,7 +294,7 @@ Partial Public Class frmConfigStrumento
     ''' Releases whichever connection Load created. Each object is disconnected or closed before it
     ''' is disposed.
     ''' </summary>
-    Private Sub frmMain_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub frmConfigStrumento_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
 
         ' On Error Resume Next lets each call continue past a failure. A failed Disconnect still
         ' reaches Dispose, and the serial port is still closed. Errors raised here are dropped
