@@ -1,7 +1,3 @@
-Imports System.Text
-
-
-
 Partial Public Class frmConfigStrumento
 
     Private Sub cmdResetErrorCount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdResetErrorCount.Click

@@ -1,8 +1,3 @@
-Imports System.IO.Ports
-Imports XDMessaging
-Imports System
-Imports System.Windows.Forms
-
 Partial Public Class frmConfigStrumento
 
 #Region "Click_Events"

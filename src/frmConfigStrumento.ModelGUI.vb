@@ -1,12 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-
-Imports System.Drawing
-Imports System.Windows.Forms
-
-
-
 Partial Public Class frmConfigStrumento
 
     ''' <summary>

@@ -1,7 +1,3 @@
-Imports QUAVOLIO.ModbusTCPLib
-Imports QUAVOLIO.ModbusTCPLib.Enums
-Imports ZedGraph
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmConfigStrumento
     Inherits System.Windows.Forms.Form
