@@ -1,11 +1,5 @@
 Partial Public Class frmConfigStrumento
 
-    ' Gestione della serializzazione delle scritture
-
-    ' Oggetto per la conversione da Long a Float
-
-    'Required by the Windows Form Designer
-
 #Region "Funzioni di scrittura dati digitale"
     ' Determina il colore sul Pict del digitale e scrive sullo strumento
     Private Sub SwitchColor_Write_Digital(ByRef pctDInput As PictureBox, ByVal iCoil As Byte)

@@ -1,7 +1,5 @@
 Partial Public Class frmConfigStrumento
 
-    'REGISTRI VARIABILI MODBUS STRUMENTI 4Ch
-
     Private Sub cmdConfigScrivi_Click(sender As System.Object, e As System.EventArgs) Handles cmdConfigScrivi.Click
         Dim bAddress As Byte
         Dim nPasso As Int32

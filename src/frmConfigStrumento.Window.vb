@@ -106,9 +106,6 @@ Partial Public Class frmConfigStrumento
     Private m_bInterfaceLock As Boolean = True
 #End Region
 
-#Region "Controls"
-#End Region
-
     Public Sub New()
         InitializeComponent()
     End Sub

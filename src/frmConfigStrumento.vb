@@ -11,10 +11,6 @@ Partial Public Class frmConfigStrumento
     ' **************** MODBUS TCP/IP *************************
     Private m_objModbusTCPMaster As QUAVOLIO.ModbusTCPLib.Master
 
-    ' Code Comment: List containing all the objects whose acquisition
-    ' has to be performed through a delayed sequence or whose value
-    ' has to be applied after a reset procedure.
-
     Private _InstrumentIP As String
 
     Private _InstrumentPort As String
