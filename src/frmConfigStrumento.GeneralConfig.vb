@@ -1,7 +1,7 @@
 Partial Public Class frmConfigStrumento
 
     Private Sub cmdConfigScrivi_Click(sender As System.Object, e As System.EventArgs) Handles cmdConfigScrivi.Click
-        Dim bAddress As Byte
+        Dim iCJCValue As Byte
         Dim nPasso As Int32
         Dim iValue As Byte
         Dim iBaudParita As Int16
@@ -91,13 +91,13 @@ Partial Public Class frmConfigStrumento
 
             'SCRITTURA CJC ABILITABILE/NON ABILITABILE-------------------------------------------------------------------------
             If chkCJC.Enabled Then
-                bAddress = 0
+                iCJCValue = 0
                 If chkCJC.Checked Then
-                    bAddress = 1
+                    iCJCValue = 1
                 End If
                 ' Unlike the other steps, a failure here only warns, and the remaining writes
                 ' continue.
-                If (EseguiScritturaUniversale(5, bAddress, tagTipoRegistroModbus.COIL) <> 0) Then
+                If (EseguiScritturaUniversale(5, iCJCValue, tagTipoRegistroModbus.COIL) <> 0) Then
                     MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0082"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
                 End If
             End If
@@ -160,8 +160,8 @@ Partial Public Class frmConfigStrumento
     ''' clsCOMHandler.EseguiRichiesta.
     ''' </summary>
     Private Function EseguiRichiestaUniversale(ByRef oReturnedValue As Object, iNumRegistro As Int32, oTipoRegistro As tagTipoRegistroModbus) As Int16
-        Dim nReadData As Object
-        nReadData = Nothing
+        Dim oReadData As Object
+        oReadData = Nothing
 
         If isEthernetInstrument Then
             'For test through COM - ModBus TCP gateway
@@ -174,21 +174,21 @@ Partial Public Class frmConfigStrumento
             m_objModbusTCPMaster.Connect(InstrumentIP, 502, True)
             Select Case oTipoRegistro
                 Case tagTipoRegistroModbus.COIL
-                    m_objModbusTCPMaster.ReadCoils(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 1, nReadData)
+                    m_objModbusTCPMaster.ReadCoils(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 1, oReadData)
                 Case tagTipoRegistroModbus.DISCRETE_INPUT
-                    m_objModbusTCPMaster.ReadDiscreteInputs(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 1, nReadData)
+                    m_objModbusTCPMaster.ReadDiscreteInputs(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 1, oReadData)
                 Case tagTipoRegistroModbus.SIGNED_INPUT_REGISTER, tagTipoRegistroModbus.UNSIGNED_INPUT_REGISTER
-                    m_objModbusTCPMaster.ReadInputRegister(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 1, nReadData)
+                    m_objModbusTCPMaster.ReadInputRegister(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 1, oReadData)
                 Case tagTipoRegistroModbus.FLOAT_INPUT_REGISTER
                     ' Float and double types span two registers, so two are requested.
-                    m_objModbusTCPMaster.ReadInputRegister(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 2, nReadData)
+                    m_objModbusTCPMaster.ReadInputRegister(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 2, oReadData)
                 Case tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER
-                    m_objModbusTCPMaster.ReadHoldingRegister(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 1, nReadData)
+                    m_objModbusTCPMaster.ReadHoldingRegister(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 1, oReadData)
                 Case tagTipoRegistroModbus.DOUBLE_HOLDING_REGISTER_12, tagTipoRegistroModbus.DOUBLE_HOLDING_REGISTER_21
-                    m_objModbusTCPMaster.ReadHoldingRegister(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 2, nReadData)
+                    m_objModbusTCPMaster.ReadHoldingRegister(1, CByte(InstrumentNumber), CUShort(iNumRegistro), 2, oReadData)
             End Select
 
-            If nReadData Is Nothing Then
+            If oReadData Is Nothing Then
                 Return -1
             End If
 
@@ -196,24 +196,24 @@ Partial Public Class frmConfigStrumento
                 Case tagTipoRegistroModbus.DOUBLE_HOLDING_REGISTER_12
                     ' Four bytes with the first register as the high word. Example: bytes 00 01 00
                     ' 02 give 65538.
-                    oReturnedValue = (nReadData(0) * 16777216.0) + (nReadData(1) * 65536.0) + (nReadData(2) * 256.0) + nReadData(3)
+                    oReturnedValue = (oReadData(0) * 16777216.0) + (oReadData(1) * 65536.0) + (oReadData(2) * 256.0) + oReadData(3)
                 Case tagTipoRegistroModbus.DOUBLE_HOLDING_REGISTER_21
                     ' Word-swapped: the second register is the high word, so the same bytes 00 01
                     ' 00 02 give 131073.
-                    oReturnedValue = (nReadData(2) * 16777216.0) + (nReadData(3) * 65536.0) + (nReadData(0) * 256.0) + nReadData(1)
+                    oReturnedValue = (oReadData(2) * 16777216.0) + (oReadData(3) * 65536.0) + (oReadData(0) * 256.0) + oReadData(1)
                 Case tagTipoRegistroModbus.FLOAT_INPUT_REGISTER
                     ' The float uses the same swapped word order as DOUBLE_HOLDING_REGISTER_21.
                     ' Magnitudes below 0.01 are reported as exactly 0.
-                    oReturnedValue = FloatFromLong((nReadData(2) * 16777216.0) + (nReadData(3) * 65536.0) + (nReadData(0) * 256.0) + nReadData(1))
+                    oReturnedValue = FloatFromLong((oReadData(2) * 16777216.0) + (oReadData(3) * 65536.0) + (oReadData(0) * 256.0) + oReadData(1))
                     If (Math.Abs(oReturnedValue) < 0.01) Then oReturnedValue = 0
                 Case tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, tagTipoRegistroModbus.UNSIGNED_INPUT_REGISTER
-                    oReturnedValue = (nReadData(0) * 256.0) + nReadData(1)
+                    oReturnedValue = (oReadData(0) * 256.0) + oReadData(1)
                 Case tagTipoRegistroModbus.SIGNED_INPUT_REGISTER, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER
-                    oReturnedValue = (nReadData(0) * 256.0) + nReadData(1)
+                    oReturnedValue = (oReadData(0) * 256.0) + oReadData(1)
                     ' 16-bit two's complement. Example: 65534 becomes -2.
                     If (oReturnedValue > 32767) Then oReturnedValue = oReturnedValue - &H10000
                 Case tagTipoRegistroModbus.COIL, tagTipoRegistroModbus.DISCRETE_INPUT
-                    oReturnedValue = nReadData(0)
+                    oReturnedValue = oReadData(0)
             End Select
 
             Return 0
@@ -259,7 +259,7 @@ Partial Public Class frmConfigStrumento
         Dim iLastConfigAddress As Int16
         Dim iLastCJCCheckedState As Int16
         Dim iAnalogInputType As Int16
-        Dim iLastIIRAddressCode As Int16
+        Dim iLastIIRSteps As Int16
         Dim iLastAnLimitCheckedState As Int16
         ' Holds the whole unsigned register: on the digital models it also carries the inputs.
         Dim iComErrorsCount As Integer
@@ -341,11 +341,11 @@ Partial Public Class frmConfigStrumento
                    InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T OrElse
                    InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R_ETH OrElse
                    InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T_ETH Then
-                    If (EseguiRichiestaUniversale(iLastIIRAddressCode, m_btIIRAddress, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0) Then
+                    If (EseguiRichiestaUniversale(iLastIIRSteps, m_btIIRAddress, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER) <> 0) Then
                         MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0039"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
                         Exit Sub
                     Else
-                        txtCostTempoFiltroIIR.Text = CStr(iLastIIRAddressCode * 25)
+                        txtCostTempoFiltroIIR.Text = CStr(iLastIIRSteps * 25)
                     End If
                 End If
 
