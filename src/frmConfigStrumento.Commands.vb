@@ -185,9 +185,9 @@ Partial Public Class frmConfigStrumento
     Private Function LettureConfig() As Boolean
         ' Each section returns False at its first failed read. Sections already filled keep their
         ' new values and later sections keep their old ones.
-        Dim bStart As Integer = 0
-        Dim bParameters As Integer = 0
-        Dim bAppoggio(7) As Integer
+        Dim iStart As Integer = 0
+        Dim iParameters As Integer = 0
+        Dim iAppoggio(7) As Integer
         Dim Ris As Short
 
         'Legge gli indirizzi IP dello strumento
@@ -201,31 +201,31 @@ Partial Public Class frmConfigStrumento
             ' All eight registers are read before any text box is written, so a failed read
             ' returns False and leaves this group's boxes as they were. Registers 4 to 11 are low
             ' and high limit pairs for channels 1 to 4.
-            Ris = EseguiRichiestaUniversale(bAppoggio(0), 4, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(0), 4, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(1), 5, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(1), 5, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(2), 6, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(2), 6, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(3), 7, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(3), 7, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(4), 8, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(4), 8, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(5), 9, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(5), 9, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(6), 10, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(6), 10, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(7), 11, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(7), 11, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
 
-            txtLowLimit1.Text = bAppoggio(0)
-            txtHighLimit1.Text = bAppoggio(1)
-            txtLowLimit2.Text = bAppoggio(2)
-            txtHighLimit2.Text = bAppoggio(3)
-            txtLowLimit3.Text = bAppoggio(4)
-            txtHighLimit3.Text = bAppoggio(5)
-            txtLowLimit4.Text = bAppoggio(6)
-            txtHighLimit4.Text = bAppoggio(7)
+            txtLowLimit1.Text = iAppoggio(0)
+            txtHighLimit1.Text = iAppoggio(1)
+            txtLowLimit2.Text = iAppoggio(2)
+            txtHighLimit2.Text = iAppoggio(3)
+            txtLowLimit3.Text = iAppoggio(4)
+            txtHighLimit3.Text = iAppoggio(5)
+            txtLowLimit4.Text = iAppoggio(6)
+            txtHighLimit4.Text = iAppoggio(7)
         End If
 
 
@@ -233,31 +233,31 @@ Partial Public Class frmConfigStrumento
         (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_V_ETH) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_I_ETH) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R_ETH) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T_ETH) Then
             ' The same buffer is reused here: registers 12 to 19 are the low and high pairs for
             ' channels 5 to 8.
-            Ris = EseguiRichiestaUniversale(bAppoggio(0), 12, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(0), 12, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(1), 13, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(1), 13, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(2), 14, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(2), 14, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(3), 15, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(3), 15, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(4), 16, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(4), 16, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(5), 17, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(5), 17, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(6), 18, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(6), 18, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bAppoggio(7), 19, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iAppoggio(7), 19, tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
 
-            txtLowLimit5.Text = bAppoggio(0)
-            txtHighLimit5.Text = bAppoggio(1)
-            txtLowLimit6.Text = bAppoggio(2)
-            txtHighLimit6.Text = bAppoggio(3)
-            txtLowLimit7.Text = bAppoggio(4)
-            txtHighLimit7.Text = bAppoggio(5)
-            txtLowLimit8.Text = bAppoggio(6)
-            txtHighLimit8.Text = bAppoggio(7)
+            txtLowLimit5.Text = iAppoggio(0)
+            txtHighLimit5.Text = iAppoggio(1)
+            txtLowLimit6.Text = iAppoggio(2)
+            txtHighLimit6.Text = iAppoggio(3)
+            txtLowLimit7.Text = iAppoggio(4)
+            txtHighLimit7.Text = iAppoggio(5)
+            txtLowLimit8.Text = iAppoggio(6)
+            txtHighLimit8.Text = iAppoggio(7)
         End If
 
         '*********************************************************
@@ -268,69 +268,69 @@ Partial Public Class frmConfigStrumento
 
             ' Register 3 holds one edge bit per input and register 4 one read-reset bit per input.
             ' Both reads must succeed before any control is changed.
-            Ris = EseguiRichiestaUniversale(bStart, 3, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iStart, 3, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
-            Ris = EseguiRichiestaUniversale(bParameters, 4, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iParameters, 4, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
 
             If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_SLIM) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I_SLIM) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_MIX) Then
                 ' Input 1 is the top bit (bit 15) and each later input is one bit lower. For
-                ' bStart = &H A000, inputs 1 and 3 get index 1 and inputs 2 and 4 get index 0.
-                cmbFronteInput1.SelectedIndex = (bStart And &H8000) >> 15 '0 --> fronte di salita, 1 --> fronte di discesa è invertito
-                cmbFronteInput2.SelectedIndex = (bStart And &H4000) >> 14 '0 --> fronte di salita, 1 --> fronte di discesa è invertito
-                cmbFronteInput3.SelectedIndex = (bStart And &H2000) >> 13 '0 --> fronte di salita, 1 --> fronte di discesa è invertito
-                cmbFronteInput4.SelectedIndex = (bStart And &H1000) >> 12 '0 --> fronte di salita, 1 --> fronte di discesa è invertito
+                ' iStart = &H A000, inputs 1 and 3 get index 1 and inputs 2 and 4 get index 0.
+                cmbFronteInput1.SelectedIndex = (iStart And &H8000) >> 15 '0 --> fronte di salita, 1 --> fronte di discesa è invertito
+                cmbFronteInput2.SelectedIndex = (iStart And &H4000) >> 14 '0 --> fronte di salita, 1 --> fronte di discesa è invertito
+                cmbFronteInput3.SelectedIndex = (iStart And &H2000) >> 13 '0 --> fronte di salita, 1 --> fronte di discesa è invertito
+                cmbFronteInput4.SelectedIndex = (iStart And &H1000) >> 12 '0 --> fronte di salita, 1 --> fronte di discesa è invertito
 
                 ' The 0 or 1 Integer is converted to Boolean, so a 1 checks the box.
-                chkReadReset1.Checked = (bParameters And &H8000) >> 15
-                chkReadReset2.Checked = (bParameters And &H4000) >> 14
-                chkReadReset3.Checked = (bParameters And &H2000) >> 13
-                chkReadReset4.Checked = (bParameters And &H1000) >> 12
+                chkReadReset1.Checked = (iParameters And &H8000) >> 15
+                chkReadReset2.Checked = (iParameters And &H4000) >> 14
+                chkReadReset3.Checked = (iParameters And &H2000) >> 13
+                chkReadReset4.Checked = (iParameters And &H1000) >> 12
             Else
-                cmbFronteInput1.SelectedIndex = (bStart And &H8000) >> 15
-                cmbFronteInput2.SelectedIndex = (bStart And &H4000) >> 14
-                cmbFronteInput3.SelectedIndex = (bStart And &H2000) >> 13
-                cmbFronteInput4.SelectedIndex = (bStart And &H1000) >> 12
+                cmbFronteInput1.SelectedIndex = (iStart And &H8000) >> 15
+                cmbFronteInput2.SelectedIndex = (iStart And &H4000) >> 14
+                cmbFronteInput3.SelectedIndex = (iStart And &H2000) >> 13
+                cmbFronteInput4.SelectedIndex = (iStart And &H1000) >> 12
 
-                chkReadReset1.Checked = (bParameters And &H8000) >> 15
-                chkReadReset2.Checked = (bParameters And &H4000) >> 14
-                chkReadReset3.Checked = (bParameters And &H2000) >> 13
-                chkReadReset4.Checked = (bParameters And &H1000) >> 12
+                chkReadReset1.Checked = (iParameters And &H8000) >> 15
+                chkReadReset2.Checked = (iParameters And &H4000) >> 14
+                chkReadReset3.Checked = (iParameters And &H2000) >> 13
+                chkReadReset4.Checked = (iParameters And &H1000) >> 12
             End If
 
 
             ' Inputs 5 to 8 are bits 11 to 8; the four-input types skip them.
             If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I8O) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I8O_ETH) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I_SLIM) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I_ETH) Then
-                cmbFronteInput5.SelectedIndex = (bStart And &H800) >> 11
-                cmbFronteInput6.SelectedIndex = (bStart And &H400) >> 10
-                cmbFronteInput7.SelectedIndex = (bStart And &H200) >> 9
-                cmbFronteInput8.SelectedIndex = (bStart And &H100) >> 8
+                cmbFronteInput5.SelectedIndex = (iStart And &H800) >> 11
+                cmbFronteInput6.SelectedIndex = (iStart And &H400) >> 10
+                cmbFronteInput7.SelectedIndex = (iStart And &H200) >> 9
+                cmbFronteInput8.SelectedIndex = (iStart And &H100) >> 8
 
-                chkReadReset5.Checked = (bParameters And &H800) >> 11
-                chkReadReset6.Checked = (bParameters And &H400) >> 10
-                chkReadReset7.Checked = (bParameters And &H200) >> 9
-                chkReadReset8.Checked = (bParameters And &H100) >> 8
+                chkReadReset5.Checked = (iParameters And &H800) >> 11
+                chkReadReset6.Checked = (iParameters And &H400) >> 10
+                chkReadReset7.Checked = (iParameters And &H200) >> 9
+                chkReadReset8.Checked = (iParameters And &H100) >> 8
             End If
 
             ' Only the sixteen-input types use the low byte, with inputs 9 to 16 on bits 7 to 0.
             If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I_ETH) Then
-                cmbFronteInput9.SelectedIndex = (bStart And &H80) >> 7
-                cmbFronteInput10.SelectedIndex = (bStart And &H40) >> 6
-                cmbFronteInput11.SelectedIndex = (bStart And &H20) >> 5
-                cmbFronteInput12.SelectedIndex = (bStart And &H10) >> 4
-                cmbFronteInput13.SelectedIndex = (bStart And &H8) >> 3
-                cmbFronteInput14.SelectedIndex = (bStart And &H4) >> 2
-                cmbFronteInput15.SelectedIndex = (bStart And &H2) >> 1
-                cmbFronteInput16.SelectedIndex = (bStart And &H1)
+                cmbFronteInput9.SelectedIndex = (iStart And &H80) >> 7
+                cmbFronteInput10.SelectedIndex = (iStart And &H40) >> 6
+                cmbFronteInput11.SelectedIndex = (iStart And &H20) >> 5
+                cmbFronteInput12.SelectedIndex = (iStart And &H10) >> 4
+                cmbFronteInput13.SelectedIndex = (iStart And &H8) >> 3
+                cmbFronteInput14.SelectedIndex = (iStart And &H4) >> 2
+                cmbFronteInput15.SelectedIndex = (iStart And &H2) >> 1
+                cmbFronteInput16.SelectedIndex = (iStart And &H1)
 
-                chkReadReset9.Checked = (bParameters And &H80) >> 7
-                chkReadReset10.Checked = (bParameters And &H40) >> 6
-                chkReadReset11.Checked = (bParameters And &H20) >> 5
-                chkReadReset12.Checked = (bParameters And &H10) >> 4
-                chkReadReset13.Checked = (bParameters And &H8) >> 3
-                chkReadReset14.Checked = (bParameters And &H4) >> 2
-                chkReadReset15.Checked = (bParameters And &H2) >> 1
-                chkReadReset16.Checked = (bParameters And &H1)
+                chkReadReset9.Checked = (iParameters And &H80) >> 7
+                chkReadReset10.Checked = (iParameters And &H40) >> 6
+                chkReadReset11.Checked = (iParameters And &H20) >> 5
+                chkReadReset12.Checked = (iParameters And &H10) >> 4
+                chkReadReset13.Checked = (iParameters And &H8) >> 3
+                chkReadReset14.Checked = (iParameters And &H4) >> 2
+                chkReadReset15.Checked = (iParameters And &H2) >> 1
+                chkReadReset16.Checked = (iParameters And &H1)
             End If
 
         End If
@@ -341,32 +341,32 @@ Partial Public Class frmConfigStrumento
             ' One register holds all sixteen output start bits, with output 1 at bit 15. Which
             ' groups are shown depends on the type. EI8I8O uses only bits 7 to 0, shown on outputs
             ' 9 to 16.
-            Ris = EseguiRichiestaUniversale(bStart, 5, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
+            Ris = EseguiRichiestaUniversale(iStart, 5, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
             If (Ris <> 0) Then Return False
 
             If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O_ETH) Then
-                chkOutputStartState1.Checked = (bStart And &H8000) >> 15
-                chkOutputStartState2.Checked = (bStart And &H4000) >> 14
-                chkOutputStartState3.Checked = (bStart And &H2000) >> 13
-                chkOutputStartState4.Checked = (bStart And &H1000) >> 12
+                chkOutputStartState1.Checked = (iStart And &H8000) >> 15
+                chkOutputStartState2.Checked = (iStart And &H4000) >> 14
+                chkOutputStartState3.Checked = (iStart And &H2000) >> 13
+                chkOutputStartState4.Checked = (iStart And &H1000) >> 12
             End If
 
             If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_SLIM) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_MIX) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O_ETH) Then
-                chkOutputStartState5.Checked = (bStart And &H800) >> 11
-                chkOutputStartState6.Checked = (bStart And &H400) >> 10
-                chkOutputStartState7.Checked = (bStart And &H200) >> 9
-                chkOutputStartState8.Checked = (bStart And &H100) >> 8
+                chkOutputStartState5.Checked = (iStart And &H800) >> 11
+                chkOutputStartState6.Checked = (iStart And &H400) >> 10
+                chkOutputStartState7.Checked = (iStart And &H200) >> 9
+                chkOutputStartState8.Checked = (iStart And &H100) >> 8
             End If
 
             If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I8O) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I8O_ETH) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16O_ETH) Then
-                chkOutputStartState9.Checked = (bStart And &H80) >> 7
-                chkOutputStartState10.Checked = (bStart And &H40) >> 6
-                chkOutputStartState11.Checked = (bStart And &H20) >> 5
-                chkOutputStartState12.Checked = (bStart And &H10) >> 4
-                chkOutputStartState13.Checked = (bStart And &H8) >> 3
-                chkOutputStartState14.Checked = (bStart And &H4) >> 2
-                chkOutputStartState15.Checked = (bStart And &H2) >> 1
-                chkOutputStartState16.Checked = (bStart And &H1)
+                chkOutputStartState9.Checked = (iStart And &H80) >> 7
+                chkOutputStartState10.Checked = (iStart And &H40) >> 6
+                chkOutputStartState11.Checked = (iStart And &H20) >> 5
+                chkOutputStartState12.Checked = (iStart And &H10) >> 4
+                chkOutputStartState13.Checked = (iStart And &H8) >> 3
+                chkOutputStartState14.Checked = (iStart And &H4) >> 2
+                chkOutputStartState15.Checked = (iStart And &H2) >> 1
+                chkOutputStartState16.Checked = (iStart And &H1)
             End If
 
         End If
@@ -375,26 +375,26 @@ Partial Public Class frmConfigStrumento
         '**********************************************************
         If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8RLY) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8RLY_ETH) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_SLIM) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I_SLIM) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8O_SLIM) Then
             ' The relay start states come from register 5 on the EI8RLY types and from register 6
-            ' on the others. For EI4I4O_SLIM this overwrites the bStart value read from register 5
+            ' on the others. For EI4I4O_SLIM this overwrites the iStart value read from register 5
             ' in the output section.
             If (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8RLY) OrElse (InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8RLY_ETH) Then
-                Ris = EseguiRichiestaUniversale(bStart, 5, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
+                Ris = EseguiRichiestaUniversale(iStart, 5, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
             Else
-                Ris = EseguiRichiestaUniversale(bStart, 6, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
+                Ris = EseguiRichiestaUniversale(iStart, 6, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER)
             End If
 
             If (Ris <> 0) Then Return False
 
             ' There is no shift here: any nonzero masked value converts to True. Relay 1 is bit 7
             ' and relay 8 is bit 0, so a value of &H81 checks relays 1 and 8 only.
-            chkReleInitialStatus1.Checked = (bStart And &H80)
-            chkReleInitialStatus2.Checked = (bStart And &H40)
-            chkReleInitialStatus3.Checked = (bStart And &H20)
-            chkReleInitialStatus4.Checked = (bStart And &H10)
-            chkReleInitialStatus5.Checked = (bStart And &H8)
-            chkReleInitialStatus6.Checked = (bStart And &H4)
-            chkReleInitialStatus7.Checked = (bStart And &H2)
-            chkReleInitialStatus8.Checked = (bStart And &H1)
+            chkReleInitialStatus1.Checked = (iStart And &H80)
+            chkReleInitialStatus2.Checked = (iStart And &H40)
+            chkReleInitialStatus3.Checked = (iStart And &H20)
+            chkReleInitialStatus4.Checked = (iStart And &H10)
+            chkReleInitialStatus5.Checked = (iStart And &H8)
+            chkReleInitialStatus6.Checked = (iStart And &H4)
+            chkReleInitialStatus7.Checked = (iStart And &H2)
+            chkReleInitialStatus8.Checked = (iStart And &H1)
         End If
 
         Return True
