@@ -5,11 +5,11 @@ Partial Public Class frmConfigStrumento
 
     Private Sub cmdDoWrite_Click(sender As Object, e As System.EventArgs) Handles cmdDoWrite.Click
 
-        ' bErrore starts True and means "no failure yet". Each write below runs only while it
+        ' bOK starts True and means "no failure yet". Each write below runs only while it
         ' is still True, because OrElse skips the call once it is False. So after the first
         ' non-zero result from EseguiScritturaUniversale, every later write is skipped and the
         ' error message is shown.
-        Dim bErrore = True
+        Dim bOK = True
 
         ' Only serial instruments open the COM port here. It is closed again at the end of
         ' this handler, after the result message.
@@ -47,21 +47,21 @@ Partial Public Class frmConfigStrumento
                 ' Analog limits are signed. Channel n has its low limit at register 2n + 2 and its
                 ' high limit at 2n + 3. For example, channel 3 uses registers 8 and 9. CInt throws
                 ' on text that is not a number, which ends the handler at that point.
-                If Not bErrore OrElse EseguiScritturaUniversale(4, CInt(txtLowLimit1.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(4, CInt(txtLowLimit1.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(5, CInt(txtHighLimit1.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(5, CInt(txtHighLimit1.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(6, CInt(txtLowLimit2.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(6, CInt(txtLowLimit2.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(7, CInt(txtHighLimit2.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(7, CInt(txtHighLimit2.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(8, CInt(txtLowLimit3.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(8, CInt(txtLowLimit3.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(9, CInt(txtHighLimit3.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(9, CInt(txtHighLimit3.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(10, CInt(txtLowLimit4.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(10, CInt(txtLowLimit4.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(11, CInt(txtHighLimit4.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(11, CInt(txtHighLimit4.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
 
                 ' Only the 8-channel analog models have channels 5 to 8, in registers 12 to 19.
@@ -74,21 +74,21 @@ Partial Public Class frmConfigStrumento
       OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8A_I_ETH _
           OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8R_ETH _
               OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8T_ETH Then
-                    If Not bErrore OrElse EseguiScritturaUniversale(12, CInt(txtLowLimit5.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(12, CInt(txtLowLimit5.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(13, CInt(txtHighLimit5.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(13, CInt(txtHighLimit5.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(14, CInt(txtLowLimit6.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(14, CInt(txtLowLimit6.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(15, CInt(txtHighLimit6.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(15, CInt(txtHighLimit6.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(16, CInt(txtLowLimit7.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(16, CInt(txtLowLimit7.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(17, CInt(txtHighLimit7.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(17, CInt(txtHighLimit7.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(18, CInt(txtLowLimit8.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(18, CInt(txtLowLimit8.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(19, CInt(txtHighLimit8.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(19, CInt(txtHighLimit8.Text), tagTipoRegistroModbus.SIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
                 End If
 
@@ -110,13 +110,13 @@ Partial Public Class frmConfigStrumento
                 ' In this family the registers from 9 up hold pulse counters, not analog limits.
                 ' The meaning of a register number depends on InstrumentType. Counter n goes to
                 ' register n + 8, so counter 1 is register 9 and counter 16 is register 24.
-                If Not bErrore OrElse EseguiScritturaUniversale(9, EmaCInt(txtCounter1.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(9, EmaCInt(txtCounter1.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(10, EmaCInt(txtCounter2.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(10, EmaCInt(txtCounter2.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(11, EmaCInt(txtCounter3.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(11, EmaCInt(txtCounter3.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                If Not bErrore OrElse EseguiScritturaUniversale(12, EmaCInt(txtCounter4.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(12, EmaCInt(txtCounter4.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
                 ' Edge selections are packed into the high bits of one register: input 1 is bit 15
                 ' and input 4 is bit 12. Each combo must have an index of 0 or 1. An index of 2
@@ -143,13 +143,13 @@ Partial Public Class frmConfigStrumento
                     OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I_SLIM _
                             OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I _
                                     OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I_ETH Then
-                    If Not bErrore OrElse EseguiScritturaUniversale(13, EmaCInt(txtCounter5.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(13, EmaCInt(txtCounter5.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(14, EmaCInt(txtCounter6.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(14, EmaCInt(txtCounter6.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(15, EmaCInt(txtCounter7.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(15, EmaCInt(txtCounter7.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(16, EmaCInt(txtCounter8.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(16, EmaCInt(txtCounter8.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
                     ' Inputs 5 to 8 take bits 11 down to 8, under inputs 1 to 4.
                     iInputValue = iInputValue _
@@ -165,21 +165,21 @@ Partial Public Class frmConfigStrumento
                 ' The 16-input models add counters 9 to 16, in registers 17 to 24.
                 If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I _
                                     OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI16I_ETH Then
-                    If Not bErrore OrElse EseguiScritturaUniversale(17, EmaCInt(txtCounter9.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(17, EmaCInt(txtCounter9.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(18, EmaCInt(txtCounter10.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(18, EmaCInt(txtCounter10.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(19, EmaCInt(txtCounter11.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(19, EmaCInt(txtCounter11.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(20, EmaCInt(txtCounter12.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(20, EmaCInt(txtCounter12.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(21, EmaCInt(txtCounter13.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(21, EmaCInt(txtCounter13.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(22, EmaCInt(txtCounter14.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(22, EmaCInt(txtCounter14.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(23, EmaCInt(txtCounter15.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(23, EmaCInt(txtCounter15.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
-                    If Not bErrore OrElse EseguiScritturaUniversale(24, EmaCInt(txtCounter16.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(24, EmaCInt(txtCounter16.Text), tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
                     iInputValue = iInputValue _
                     + cmbFronteInput9.SelectedIndex * 128 _
@@ -201,9 +201,9 @@ Partial Public Class frmConfigStrumento
                 End If
 
                 ' stato inizale input impulsivi
-                If Not bErrore OrElse EseguiScritturaUniversale(3, iInputValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(3, iInputValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
                 ' bit clear on read 
-                If Not bErrore OrElse EseguiScritturaUniversale(4, iTmpValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(4, iTmpValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
 
             End If
@@ -258,7 +258,7 @@ Partial Public Class frmConfigStrumento
 
                 ' Register 5 gets the packed start state of all outputs. It is written once, after
                 ' every bit group has been added.
-                If Not bErrore OrElse EseguiScritturaUniversale(5, iTmpValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                If Not bOK OrElse EseguiScritturaUniversale(5, iTmpValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
             End If
 
@@ -286,18 +286,18 @@ Partial Public Class frmConfigStrumento
                 If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_SLIM _
                      OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I_SLIM _
                    OrElse InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8O_SLIM Then
-                    If Not bErrore OrElse EseguiScritturaUniversale(6, iTmpValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(6, iTmpValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
                 Else
-                    If Not bErrore OrElse EseguiScritturaUniversale(5, iTmpValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bErrore = False
+                    If Not bOK OrElse EseguiScritturaUniversale(5, iTmpValue, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False) <> 0 Then bOK = False
 
                 End If
             End If
 
 
-            ' bErrore False means at least one write returned non-zero or was skipped after one
+            ' bOK False means at least one write returned non-zero or was skipped after one
             ' did. Message texts come from resources keyed by the language prefix plus a number.
-            If Not bErrore Then
+            If Not bOK Then
                 MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0046"), MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
             Else
                 MsgBox(My.Resources.ResourceManager.GetString(g_sLanguage & "0099"), MsgBoxStyle.Information, My.Resources.ResourceManager.GetString(g_sLanguage & "0017"))
