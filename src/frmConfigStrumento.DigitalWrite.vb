@@ -42,7 +42,7 @@ Partial Public Class frmConfigStrumento
         Dim iFronteInput As Int16 = 0
         Dim iReadReset As Int16 = 0
         Dim iOutputStartState As Int16 = 0
-        Dim iReset As Int16 = 0
+        Dim iReleInitialStatus As Int16 = 0
 
         ' Controllo qui che i controlli di testo abbiano un valore
         If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I_SLIM Or InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_SLIM Then
@@ -72,7 +72,7 @@ Partial Public Class frmConfigStrumento
             chkOutputStartState7.CheckState * 2 + chkOutputStartState8.CheckState
         ' Relay 1 goes in bit 1 and relay 2 in bit 0. This register is written for every
         ' instrument type.
-        iReset = chkReleInitialStatus1.CheckState * 2 + chkReleInitialStatus2.CheckState
+        iReleInitialStatus = chkReleInitialStatus1.CheckState * 2 + chkReleInitialStatus2.CheckState
 
         ' Scrittura dati
         If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI8I_SLIM Or InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4I4O_SLIM Then
@@ -100,7 +100,7 @@ Partial Public Class frmConfigStrumento
             EseguiScritturaUniversale(5, iOutputStartState, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False)
         End If
         ' Start status delle uscite
-        EseguiScritturaUniversale(6, iReset, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False)
+        EseguiScritturaUniversale(6, iReleInitialStatus, tagTipoRegistroModbus.UNSIGNED_HOLDING_REGISTER, False)
     End Sub
 
 
