@@ -134,7 +134,7 @@ Partial Public Class frmConfigStrumento
     ''' each other's value.
     ''' </summary>
     Private Function FloatFromLong(ByVal lValue As Long) As Single
-        m_oConverter.SingleValue = CType(0, Single)
+        m_oConverter.SingleValue = 0
         m_oConverter.LongValue = lValue
         Return m_oConverter.SingleValue
     End Function
