@@ -123,9 +123,9 @@ Partial Public Class frmConfigStrumento
     ''' </summary>
     Private Function SlopeToInt(ByVal sValue As String) As Byte
         If sValue = "Salita" Then
-            SlopeToInt = 0
+            SlopeToInt = tagFronteDigitale.SALITA
         Else
-            SlopeToInt = 1
+            SlopeToInt = tagFronteDigitale.DISCESA
         End If
     End Function
 
