@@ -24,7 +24,7 @@ Partial Class frmConfigConvertitore
         Me.cmbConfigBaudRate = New System.Windows.Forms.ComboBox()
         Me.lblBaudRate = New System.Windows.Forms.Label()
         Me.lblCommStatus = New System.Windows.Forms.Label()
-        Me.cmdDoContinousRead = New System.Windows.Forms.Button()
+        Me.cmdDoContinuousRead = New System.Windows.Forms.Button()
         Me.cmdDoWrite = New System.Windows.Forms.Button()
         Me.cmdDoRead = New System.Windows.Forms.Button()
         Me.tmrLetturaContinua = New System.Windows.Forms.Timer(Me.components)
@@ -349,15 +349,15 @@ Partial Class frmConfigConvertitore
         Me.lblCommStatus.Text = "OK"
         Me.lblCommStatus.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'cmdDoContinousRead
+        'cmdDoContinuousRead
         '
-        Me.cmdDoContinousRead.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmdDoContinousRead.Location = New System.Drawing.Point(436, 35)
-        Me.cmdDoContinousRead.Name = "cmdDoContinousRead"
-        Me.cmdDoContinousRead.Size = New System.Drawing.Size(164, 28)
-        Me.cmdDoContinousRead.TabIndex = 40
-        Me.cmdDoContinousRead.Text = "Avvia lettura dati"
-        Me.cmdDoContinousRead.UseVisualStyleBackColor = True
+        Me.cmdDoContinuousRead.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdDoContinuousRead.Location = New System.Drawing.Point(436, 35)
+        Me.cmdDoContinuousRead.Name = "cmdDoContinuousRead"
+        Me.cmdDoContinuousRead.Size = New System.Drawing.Size(164, 28)
+        Me.cmdDoContinuousRead.TabIndex = 40
+        Me.cmdDoContinuousRead.Text = "Avvia lettura dati"
+        Me.cmdDoContinuousRead.UseVisualStyleBackColor = True
         '
         'cmdDoWrite
         '
@@ -1775,7 +1775,7 @@ Partial Class frmConfigConvertitore
         Me.Controls.Add(Me.grpIngressi)
         Me.Controls.Add(Me.lblCommStatus)
         Me.Controls.Add(Me.cmdDoRead)
-        Me.Controls.Add(Me.cmdDoContinousRead)
+        Me.Controls.Add(Me.cmdDoContinuousRead)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -1818,7 +1818,7 @@ Partial Class frmConfigConvertitore
     Friend WithEvents lblBaudRate As System.Windows.Forms.Label
     Friend WithEvents cmdDoWrite As System.Windows.Forms.Button
     Friend WithEvents cmdDoRead As System.Windows.Forms.Button
-    Friend WithEvents cmdDoContinousRead As System.Windows.Forms.Button
+    Friend WithEvents cmdDoContinuousRead As System.Windows.Forms.Button
     Friend WithEvents cmdResetStrumento As System.Windows.Forms.Button
     Friend WithEvents tmrLetturaContinua As System.Windows.Forms.Timer
     Friend WithEvents txtCostTempoFiltroIIR As System.Windows.Forms.MaskedTextBox

@@ -317,7 +317,7 @@ Partial Public Class frmConfigConvertitore
         ChangeStatusLabel(False, lblCommStatus, True)
         ChangeStatusLabel(LettureDati(), lblCommStatus)
 
-        ' cmdDoContinousRead_Click uses Enabled as the polling flag, so it must be True again when
+        ' cmdDoContinuousRead_Click uses Enabled as the polling flag, so it must be True again when
         ' the tick ends. Otherwise the next click would start polling instead of stopping it.
         tmrLetturaContinua.Enabled = True
         tmrLetturaContinua.Start()
@@ -369,12 +369,12 @@ Partial Public Class frmConfigConvertitore
     End Sub
 
     '//************************************************************************************************************
-    Private Sub cmdDoContinousRead_Click(sender As System.Object, e As System.EventArgs) Handles cmdDoContinousRead.Click
+    Private Sub cmdDoContinuousRead_Click(sender As System.Object, e As System.EventArgs) Handles cmdDoContinuousRead.Click
 
         ' The timer's Enabled flag is the only state for continuous mode, and each click flips it.
         If Not tmrLetturaContinua.Enabled Then
 
-            cmdDoContinousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0008")
+            cmdDoContinuousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0008")
             tmrLetturaContinua.Enabled = True
             ' While polling, the general config, the read and write buttons and every editing
             ' group are disabled. Nothing can be written or edited while values refresh.
@@ -389,7 +389,7 @@ Partial Public Class frmConfigConvertitore
 
             ' This branch restores every control the branch above disables. Keep both lists in
             ' step.
-            cmdDoContinousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0044")
+            cmdDoContinuousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0044")
             tmrLetturaContinua.Enabled = False
             grpGeneralConfig.Enabled = True
             cmdDoRead.Enabled = True

@@ -236,7 +236,7 @@ Partial Public Class frmConfigConvertitore
         lblFondoScala2.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0150")
         lblFondoScalaMAT.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0150")
 
-        cmdDoContinousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0067")
+        cmdDoContinuousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0067")
         cmdDoRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0068")
         cmdDoWrite.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0069")
 

@@ -148,7 +148,7 @@ Partial Public Class frmConfigStrumento
     ''' Toggles polling. On start, the serial port stays open for the whole session and
     ''' m_bInterfaceLock stays True; both are released only when polling is stopped here.
     ''' </summary>
-    Private Sub cmdDoContinousRead_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDoContinousRead.Click
+    Private Sub cmdDoContinuousRead_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDoContinuousRead.Click
         m_bInterfaceLock = True
         tmrBlinkScriviStrum.Enabled = False
         cmdDoWrite.BackColor = System.Drawing.SystemColors.ButtonFace
@@ -156,7 +156,7 @@ Partial Public Class frmConfigStrumento
         ' The timer's Enabled flag also serves as the polling state. The Tick handler re-enables
         ' it after each pass.
         If (tmrLetturaContinua.Enabled = False) Then 'fa partire la lettura continua
-            cmdDoContinousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0008")
+            cmdDoContinuousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0008")
             If (isEthernetInstrument = False) Then m_objCOMPort.OpenPort()
 
             Me.tmrLetturaContinua.Enabled = True
@@ -166,7 +166,7 @@ Partial Public Class frmConfigStrumento
             cmdDoWrite.Enabled = False
 
         Else 'stoppa la lettura continua
-            cmdDoContinousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0044")
+            cmdDoContinuousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0044")
 
             tmrLetturaContinua.Enabled = False
             If (isEthernetInstrument = False) Then m_objCOMPort.ClosePort()

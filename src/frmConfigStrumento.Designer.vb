@@ -28,7 +28,7 @@ Partial Public Class frmConfigStrumento
         Me.cmdConfigLeggi = New System.Windows.Forms.Button()
         Me.cmdConfigScrivi = New System.Windows.Forms.Button()
         Me.txtConfigModbusAddress = New System.Windows.Forms.MaskedTextBox()
-        Me.radAnalogLimit = New System.Windows.Forms.CheckBox()
+        Me.chkAnalogLimit = New System.Windows.Forms.CheckBox()
         Me.lblIndirizzoModbus = New System.Windows.Forms.Label()
         Me.cmbConfigParita = New System.Windows.Forms.ComboBox()
         Me.lblParità = New System.Windows.Forms.Label()
@@ -89,7 +89,7 @@ Partial Public Class frmConfigStrumento
         Me.lblAnalogInput1 = New System.Windows.Forms.Label()
         Me.lblLetturaINT = New System.Windows.Forms.Label()
         Me.lblCommStatus = New System.Windows.Forms.Label()
-        Me.cmdDoContinousRead = New System.Windows.Forms.Button()
+        Me.cmdDoContinuousRead = New System.Windows.Forms.Button()
         Me.cmdDoWrite = New System.Windows.Forms.Button()
         Me.cmdDoRead = New System.Windows.Forms.Button()
         Me.grpDigitali = New System.Windows.Forms.GroupBox()
@@ -316,7 +316,7 @@ Partial Public Class frmConfigStrumento
         Me.grpGeneralConfig.Controls.Add(Me.cmdConfigLeggi)
         Me.grpGeneralConfig.Controls.Add(Me.cmdConfigScrivi)
         Me.grpGeneralConfig.Controls.Add(Me.txtConfigModbusAddress)
-        Me.grpGeneralConfig.Controls.Add(Me.radAnalogLimit)
+        Me.grpGeneralConfig.Controls.Add(Me.chkAnalogLimit)
         Me.grpGeneralConfig.Controls.Add(Me.lblIndirizzoModbus)
         Me.grpGeneralConfig.Controls.Add(Me.cmbConfigParita)
         Me.grpGeneralConfig.Controls.Add(Me.lblParità)
@@ -523,16 +523,16 @@ Partial Public Class frmConfigStrumento
         Me.txtConfigModbusAddress.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txtConfigModbusAddress.ValidatingType = GetType(Integer)
         '
-        'radAnalogLimit
+        'chkAnalogLimit
         '
-        Me.radAnalogLimit.AutoSize = True
-        Me.radAnalogLimit.BackColor = System.Drawing.SystemColors.Control
-        Me.radAnalogLimit.Location = New System.Drawing.Point(153, 86)
-        Me.radAnalogLimit.Name = "radAnalogLimit"
-        Me.radAnalogLimit.Size = New System.Drawing.Size(98, 17)
-        Me.radAnalogLimit.TabIndex = 6
-        Me.radAnalogLimit.Text = "Abilita Limitatori"
-        Me.radAnalogLimit.UseVisualStyleBackColor = False
+        Me.chkAnalogLimit.AutoSize = True
+        Me.chkAnalogLimit.BackColor = System.Drawing.SystemColors.Control
+        Me.chkAnalogLimit.Location = New System.Drawing.Point(153, 86)
+        Me.chkAnalogLimit.Name = "chkAnalogLimit"
+        Me.chkAnalogLimit.Size = New System.Drawing.Size(98, 17)
+        Me.chkAnalogLimit.TabIndex = 6
+        Me.chkAnalogLimit.Text = "Abilita Limitatori"
+        Me.chkAnalogLimit.UseVisualStyleBackColor = False
         '
         'lblIndirizzoModbus
         '
@@ -1259,15 +1259,15 @@ Partial Public Class frmConfigStrumento
         Me.lblCommStatus.Text = "OK"
         Me.lblCommStatus.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'cmdDoContinousRead
+        'cmdDoContinuousRead
         '
-        Me.cmdDoContinousRead.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmdDoContinousRead.Location = New System.Drawing.Point(624, 40)
-        Me.cmdDoContinousRead.Name = "cmdDoContinousRead"
-        Me.cmdDoContinousRead.Size = New System.Drawing.Size(185, 28)
-        Me.cmdDoContinousRead.TabIndex = 19
-        Me.cmdDoContinousRead.Text = "Avvia lettura dati"
-        Me.cmdDoContinousRead.UseVisualStyleBackColor = True
+        Me.cmdDoContinuousRead.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdDoContinuousRead.Location = New System.Drawing.Point(624, 40)
+        Me.cmdDoContinuousRead.Name = "cmdDoContinuousRead"
+        Me.cmdDoContinuousRead.Size = New System.Drawing.Size(185, 28)
+        Me.cmdDoContinuousRead.TabIndex = 19
+        Me.cmdDoContinuousRead.Text = "Avvia lettura dati"
+        Me.cmdDoContinuousRead.UseVisualStyleBackColor = True
         '
         'cmdDoWrite
         '
@@ -3186,7 +3186,7 @@ Partial Public Class frmConfigStrumento
         Me.Controls.Add(Me.lblCommStatus)
         Me.Controls.Add(Me.cmdDoRead)
         Me.Controls.Add(Me.cmdDoWrite)
-        Me.Controls.Add(Me.cmdDoContinousRead)
+        Me.Controls.Add(Me.cmdDoContinuousRead)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -3261,7 +3261,7 @@ Partial Public Class frmConfigStrumento
     Friend WithEvents txtAnalogIntRead1 As System.Windows.Forms.TextBox
     Friend WithEvents lblLetturaINT As System.Windows.Forms.Label
     Friend WithEvents cmdConfigLeggi As System.Windows.Forms.Button
-    Friend WithEvents radAnalogLimit As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAnalogLimit As System.Windows.Forms.CheckBox
     Friend WithEvents grpDigitali As System.Windows.Forms.GroupBox
     Friend WithEvents pctDigitalInputValue1 As System.Windows.Forms.PictureBox
     Friend WithEvents lblDigitalInput1 As System.Windows.Forms.Label
@@ -3291,7 +3291,7 @@ Partial Public Class frmConfigStrumento
     Friend WithEvents chkReadReset1 As System.Windows.Forms.CheckBox
     Friend WithEvents lblResetOnRead As System.Windows.Forms.Label
     Friend WithEvents lblContatore As System.Windows.Forms.Label
-    Friend WithEvents cmdDoContinousRead As System.Windows.Forms.Button
+    Friend WithEvents cmdDoContinuousRead As System.Windows.Forms.Button
     Friend WithEvents cmbFronteInput8 As System.Windows.Forms.ComboBox
     Friend WithEvents cmbFronteInput7 As System.Windows.Forms.ComboBox
     Friend WithEvents cmbFronteInput6 As System.Windows.Forms.ComboBox

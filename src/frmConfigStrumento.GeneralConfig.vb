@@ -46,8 +46,8 @@ Partial Public Class frmConfigStrumento
             'SCRITTURA COIL PER FUNZIONAMENTO ANALOGICA FONDOSCALA/PERCENTUALE------------------------------------------
             iValue = 0
             ' Coil 4 is written only while the box is enabled; an unchecked box writes 0.
-            If (radAnalogLimit.Enabled = True) Then
-                If (radAnalogLimit.Checked = True) Then
+            If (chkAnalogLimit.Enabled = True) Then
+                If (chkAnalogLimit.Checked = True) Then
                     iValue = 1
                 End If
                 If (EseguiScritturaUniversale(4, iValue, tagTipoRegistroModbus.COIL) <> 0) Then
@@ -367,7 +367,7 @@ Partial Public Class frmConfigStrumento
                 If (EseguiRichiestaUniversale(iLastAnLimitCheckedState, 4, tagTipoRegistroModbus.COIL) = 0) Then
                     ' A failure of this read warns without leaving the procedure. The input-type
                     ' register is read only when this read succeeds.
-                    radAnalogLimit.Checked = (iLastAnLimitCheckedState <> 0)
+                    chkAnalogLimit.Checked = (iLastAnLimitCheckedState <> 0)
 
                     If InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4R_SLIM OrElse
                        InstrumentType = tagHWCODE_EpikInstrument.HWCODE_EI4T_SLIM OrElse

@@ -27,7 +27,7 @@ Partial Public Class frmConfigStrumento
         'Tab Configurazione Strumento
         'Analogici
         Me.lblTipoIngresso.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0059")
-        Me.radAnalogLimit.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0060")
+        Me.chkAnalogLimit.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0060")
         Me.cmdAvviaCalibrazione.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0061")
 
         Me.grpAnalogiche.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0062")
@@ -61,7 +61,7 @@ Partial Public Class frmConfigStrumento
         Me.lblLimiteSuperiore.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0066")
 
         'Bottoni di Lettura/Scrittura
-        Me.cmdDoContinousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0067")
+        Me.cmdDoContinuousRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0067")
         Me.cmdDoRead.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0068")
         Me.cmdDoWrite.Text = My.Resources.Resources.ResourceManager.GetString(g_sLanguage & "0069")
 
@@ -316,7 +316,7 @@ Partial Public Class frmConfigStrumento
                 grpDigitali.Enabled = True
                 lblTipoIngresso.Enabled = False
                 cmbAnalogInputType.Enabled = False
-                radAnalogLimit.Enabled = False
+                chkAnalogLimit.Enabled = False
                 lblTemperatura.Enabled = False
                 txtTemperatura.Enabled = False
                 lblCostTempoFiltroIIR.Enabled = False

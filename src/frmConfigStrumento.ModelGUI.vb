@@ -158,7 +158,7 @@ Partial Public Class frmConfigStrumento
                                     grpDigitali, _
                                     lblTipoIngresso, _
                                     cmbAnalogInputType, _
-                                    radAnalogLimit, _
+                                    chkAnalogLimit, _
                                     lblCostTempoFiltroIIR, _
                                     txtCostTempoFiltroIIR, _
                                     lblTemperatura, _
@@ -260,7 +260,7 @@ Partial Public Class frmConfigStrumento
                 chkOutputStartState16, _
                 lblTipoIngresso, _
                 cmbAnalogInputType, _
-                radAnalogLimit, _
+                chkAnalogLimit, _
                 lblCostTempoFiltroIIR, _
                 txtCostTempoFiltroIIR, _
                 lblIndirizzoIP, _
@@ -823,7 +823,7 @@ Partial Public Class frmConfigStrumento
                                         txtTemperatura, _
                                         lblTipoIngresso, _
                                         cmbAnalogInputType, _
-                                        radAnalogLimit, _
+                                        chkAnalogLimit, _
                                         lblCostTempoFiltroIIR, _
                                         txtCostTempoFiltroIIR)
         End If

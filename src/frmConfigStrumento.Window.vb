@@ -174,7 +174,7 @@ Partial Public Class frmConfigStrumento
         AddHandler txtConfigModbusAddress.TextChanged, AddressOf GeneralTextChanged
         AddHandler txtConfigIPAddress.TextChanged, AddressOf GeneralTextChanged
         AddHandler txtCostTempoFiltroIIR.TextChanged, AddressOf GeneralTextChanged
-        AddHandler radAnalogLimit.CheckedChanged, AddressOf GeneralTextChanged
+        AddHandler chkAnalogLimit.CheckedChanged, AddressOf GeneralTextChanged
         AddHandler chkCJC.CheckedChanged, AddressOf GeneralTextChanged
         AddHandler cmbConfigBaudRate.SelectedIndexChanged, AddressOf GeneralTextChanged
         AddHandler cmbConfigParita.SelectedIndexChanged, AddressOf GeneralTextChanged

@@ -69,10 +69,10 @@ Public Class ConvertitoriTests
                    Configura(frm, 4, Sub(f)
                                          Dim iDa As Integer = Log().Length
                                          f.txtInputRead1.Text = ""
-                                         f.cmdDoContinousRead.PerformClick()
+                                         f.cmdDoContinuousRead.PerformClick()
                                          Assert.False(f.cmdDoWrite.Enabled)
                                          Attendi(Function() Log(iDa).Count(Function(l) l.Contains("<- 04 04 00 03 00 02")) >= 2, 10)
-                                         f.cmdDoContinousRead.PerformClick()
+                                         f.cmdDoContinuousRead.PerformClick()
                                          Assert.True(f.cmdDoWrite.Enabled)
                                          Assert.Equal(Format(24.5, "0.000"), f.txtInputRead1.Text)
                                          Dim dtFine As DateTime = Now.AddSeconds(0.3)

@@ -79,9 +79,9 @@ Public Class EthernetTests
                 f.cmdDoRead.PerformClick()
                 Assert.Equal("-5", f.txtLowLimit1.Text)
                 f.txtAnalogFloatRead1.Text = ""
-                f.cmdDoContinousRead.PerformClick()
+                f.cmdDoContinuousRead.PerformClick()
                 Attendi(Function() f.txtAnalogFloatRead1.Text <> "", 10)
-                f.cmdDoContinousRead.PerformClick()
+                f.cmdDoContinuousRead.PerformClick()
 
                 Messaggi.Clear()
                 ' The connection drops: the next write gets no reply.

@@ -33,7 +33,7 @@ Public Class ModuliIOTests
                 Assert.Equal(Format(1.25, "0.###"), f.txtAnalogFloatRead1.Text)
                 f.cmbConfigBaudRate.Text = "19200"
                 f.txtCostTempoFiltroIIR.Text = "250"
-                f.radAnalogLimit.Checked = True
+                f.chkAnalogLimit.Checked = True
                 f.cmdConfigScrivi.PerformClick()
                 Assert.Equal({Testo("0027"), Testo("0081"), Testo("0098")}, Messaggi)
             End Sub)
@@ -43,7 +43,7 @@ Public Class ModuliIOTests
                 Assert.Empty(Messaggi)
                 Assert.Equal("19200", f.cmbConfigBaudRate.Text)
                 Assert.Equal("250", f.txtCostTempoFiltroIIR.Text)
-                Assert.True(f.radAnalogLimit.Checked)
+                Assert.True(f.chkAnalogLimit.Checked)
                 f.cmdResetErrorCount.PerformClick()
                 Assert.Equal({Testo("0041")}, Messaggi)
                 Assert.Equal(1, Leggi(1, 2, tagTipoRegistroModbus.COIL))
@@ -52,9 +52,9 @@ Public Class ModuliIOTests
                 Assert.Equal(1, Leggi(1, 1, tagTipoRegistroModbus.COIL))
 
                 f.txtAnalogFloatRead2.Text = ""
-                f.cmdDoContinousRead.PerformClick()
+                f.cmdDoContinuousRead.PerformClick()
                 Attendi(Function() f.txtAnalogFloatRead2.Text = Format(2.5, "0.###"), 10)
-                f.cmdDoContinousRead.PerformClick()
+                f.cmdDoContinuousRead.PerformClick()
                 Assert.False(f.tmrLetturaContinua.Enabled)
                 Assert.True(f.cmdDoRead.Enabled)
                 Assert.Equal("OK", f.lblCommStatus.Text)
@@ -86,7 +86,7 @@ Public Class ModuliIOTests
                 Clicca(f.pctDigitalInputValue10)
                 Assert.Equal(Color.Green, f.pctDigitalInputValue10.BackColor)
 
-                f.cmdDoContinousRead.PerformClick()
+                f.cmdDoContinuousRead.PerformClick()
                 Clicca(f.pctDigitalInputValue11)
                 Attendi(Function() f.pctDigitalInputValue11.BackColor = Color.Green, 10)
             End Sub)
