@@ -588,11 +588,10 @@ Public Class clsCOMHandler
             ' function 16 reply holds address, function, register and count, then the CRC.
             If oTipoRegistro = tagTipoRegistroModbus.FLOAT_HOLDING_REGISTER Then
                 m_objCOMPort.Write(m_btFloatRequest, 0, 13)
-                iSizeOfCommand = 8
             Else
                 m_objCOMPort.Write(m_btRequest, 0, 8)
-                iSizeOfCommand = 8
             End If
+            iSizeOfCommand = 8
 
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             'Aspettiamo 100 ms prima di interrogare la uC in lettura sulla seriale
